@@ -245,10 +245,10 @@ namespace Ixnovia.Company.Datev.Rewe.Writer
         private protected string GetHeaderLine2(List<CSVFieldInfo> cSVFieldInfos)
         {
             StringBuilder stringBuilder = new StringBuilder();
-            for (int i = 0; i <= cSVFieldInfos.Count - 2; i++)
+            for (int i = 0; i <= cSVFieldInfos.Count - 1; i++)
             {
                 CSVFieldInfo cSVFieldInfo = cSVFieldInfos[i];
-                if (i > 0 && i < cSVFieldInfos.Count - 1)
+                if (i > 0 && i < cSVFieldInfos.Count)
                 {
                     stringBuilder.Append(";");
                 }

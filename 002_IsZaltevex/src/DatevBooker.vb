@@ -800,8 +800,8 @@ Friend Class DatevBooker
 
             Dim fh As New FileHeader
             With fh
-                .CSVFormatVersionNumber = CSVFormatVersionNumber.FileFormatVersion110
-                .DataCategoryID = DataCategoryID.CreditorInvoices
+                .CSVFormatVersionNumber = CSVFormatVersionNumber.v5_10
+                .DataCategoryID = DataCategoryID.AccountingSequence
                 .FormatVersion = 7
                 .Origin = "DK"
                 .AdvisorNumber = _IsZaltevexSession.DatevSettings.DatevSettingsRow.DatevBeraterNo

@@ -39,14 +39,14 @@ Friend Class IsZaltevexLog
     Friend ReadOnly Property HasErrors() As Boolean
         Get
             ' ErrorLevel is stored as an integer, so the enum is converted for the comparison.
-            Dim mRows As List(Of dtsIsZaltevexSession.tabLogRow) = _IsZaltevexSession.DataSet.tabLog.Where(Function(e) e.ErrorLevel = CInt(ErrorLogLevels.ErrorLevel)).ToList
+            Dim mRows As List(Of dtsIsZaltevexSession.tabLogRow) = _IsZaltevexSession.DataSet.tabLog.Where(Function(e) e.ErrorLevel = CInt(ErrorLogLevels.Failure)).ToList
             Return Not mRows Is Nothing AndAlso mRows.Count() > 0
         End Get
     End Property
 
     Friend ReadOnly Property HasWarnings() As Boolean
         Get
-            Dim mRows As List(Of dtsIsZaltevexSession.tabLogRow) = _IsZaltevexSession.DataSet.tabLog.Where(Function(e) e.ErrorLevel = CInt(ErrorLogLevels.WarnlingLevel)).ToList
+            Dim mRows As List(Of dtsIsZaltevexSession.tabLogRow) = _IsZaltevexSession.DataSet.tabLog.Where(Function(e) e.ErrorLevel = CInt(ErrorLogLevels.Warning)).ToList
             Return Not mRows Is Nothing AndAlso mRows.Count() > 0
         End Get
     End Property
@@ -119,9 +119,9 @@ Friend Class IsZaltevexLog
                         Select Case mLogEntry.ErrorLevel
                             Case ErrorLogLevels.Information
                                 mActualLine = "Information"
-                            Case ErrorLogLevels.WarnlingLevel
+                            Case ErrorLogLevels.Warning
                                 mActualLine = "Warnung"
-                            Case ErrorLogLevels.ErrorLevel
+                            Case ErrorLogLevels.Failure
                                 mActualLine = "Fehler"
                         End Select
                         ' A label longer than 15 characters is not cut. "Information", at 11

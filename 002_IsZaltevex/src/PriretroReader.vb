@@ -992,7 +992,7 @@ Friend Class PriretroReader : Implements IDisposable
             'Informationsdatensätze existieren bereits
 
             'tabSettlementReports
-            Dim DefaultDateTime As New DateTime
+            Dim DefaultDateTime As New Date
 
             With Settlement
                 ' A new DateTime is DateTime.MinValue, which clears the earlier batch dates so the

@@ -625,13 +625,13 @@ End Class
 Friend Class BillingInfo
 
     Private _MandateID As Integer = -1
-    Private _BookingDate As DateTime = DateTime.MinValue
+    Private _BookingDate As Date = Date.MinValue
     Private _PayableBookings As Integer = 0
 
     ''' <summary>
     ''' Initialisiert die Klasse.
     ''' </summary>
-    Friend Sub New(ByVal MandateID As Integer, ByVal BookingDate As DateTime, ByVal PayableBookings As Integer)
+    Friend Sub New(ByVal MandateID As Integer, ByVal BookingDate As Date, ByVal PayableBookings As Integer)
         ' An ID of 0 is accepted and only negative IDs throw. The booking date and count are
         ' not checked.
         If MandateID < 0 Then Throw New ApplicationException("Die MandantenID darf nicht kleiner 0 sein.")
@@ -649,7 +649,7 @@ Friend Class BillingInfo
         End Get
     End Property
 
-    Friend ReadOnly Property BookingDate() As DateTime
+    Friend ReadOnly Property BookingDate() As Date
         Get
             Return _BookingDate
         End Get

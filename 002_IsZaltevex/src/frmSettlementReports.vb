@@ -1383,7 +1383,7 @@ Friend Class frmSettlementReports
                             ' Images are fetched by index, so each TotalStatusImageKey value must
                             ' equal the position at which the constructor added its image.
                             celmage = Me._TotalStatusImageList.Images(CInt(TotalStatusImageKey.Green))
-                        Case TotalStatus.NotMapped, TotalStatus.InProgress
+                        Case TotalStatus.IsNew, TotalStatus.Working
                             celmage = Me._TotalStatusImageList.Images(CInt(TotalStatusImageKey.Yellow))
                         ' Every TotalStatus value other than Complete, NotMapped and InProgress
                         ' falls through to red.
