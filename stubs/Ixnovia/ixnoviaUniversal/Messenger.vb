@@ -13,6 +13,8 @@ Namespace ixnoviaUniversal
         Public Shared ReadOnly Answers As New Queue(Of MsgBoxResult)
         ''' <summary>Testnaht: jedes Show (angezeigt oder beantwortet) hängt "&lt;id&gt;: &lt;Text&gt;" an.</summary>
         Public Shared ReadOnly ShownMessages As New List(Of String)
+        ''' <summary>Testnaht: ohne vorliegende Antwort wirft Show, statt ein Meldungsfenster zu zeigen.</summary>
+        Public Shared Property Unattended As Boolean
 
         Private ReadOnly _Messages As New Dictionary(Of Integer, MessageItem)
 
@@ -85,6 +87,7 @@ Namespace ixnoviaUniversal
                 Dim Formatted = Text(Params)
                 ShownMessages.Add(_ID & ": " & Formatted)
                 If Answers.Count > 0 Then Return Answers.Dequeue()
+                If Unattended Then Throw New InvalidOperationException("Unbeantwortete Meldung " & Formatted)
                 Return MsgBox(Formatted, _Style, _Title)
             End Function
         End Class

@@ -241,7 +241,7 @@ Namespace ixnoviaUniversal
                     Messenger.ShownMessages.Add("Lock: " & Text)
                     If Messenger.Answers.Count > 0 Then
                         Messenger.Answers.Dequeue()
-                    Else
+                    ElseIf Not Messenger.Unattended Then
                         MsgBox(Text, MsgBoxStyle.OkOnly Or MsgBoxStyle.Exclamation, "IsZaltevex")
                     End If
                 End If
