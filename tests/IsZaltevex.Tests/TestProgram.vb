@@ -66,6 +66,32 @@ Friend Class TestProgram
                                  End Sub)
   End Sub
 
+  ''' <summary>
+  ''' Answers the next open/save file dialog with FileName (a full name). Mono draws the dialog as a
+  ''' form of its own: the name goes into its file name box, then its accept button is pressed.
+  ''' </summary>
+  Friend Shared Sub ChooseFile(FileName As String)
+    Dim DialogTimer As New Windows.Forms.Timer With {.Interval = 100}
+    AddHandler DialogTimer.Tick, Sub()
+                                   Dim Dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType.Name = "DialogForm" AndAlso f.Visible)
+                                   If Dialog IsNot Nothing Then
+                                     DialogTimer.Stop()
+                                     DialogTimer.Dispose()
+                                     Dim Controls As New List(Of Control)
+                                     Dim Collect As Action(Of Control) = Sub(c)
+                                                                            Controls.Add(c)
+                                                                            For Each Child As Control In c.Controls
+                                                                              Collect(Child)
+                                                                            Next
+                                                                          End Sub
+                                     Collect(Dialog)
+                                     Controls.OfType(Of ComboBox).First(Function(c) c.GetType Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = FileName
+                                     Dialog.AcceptButton.PerformClick()
+                                   End If
+                                 End Sub
+    DialogTimer.Start()
+  End Sub
+
   ''' <summary>Closes the main window (which saves) and releases the data folder.</summary>
   Friend Sub Close()
     If MainWindow IsNot Nothing Then
