@@ -115,7 +115,8 @@ Friend Module AdviceFiles
 
   ''' <summary>
   ''' Starts the program on a data folder whose base database lists mandate 25, opens it, sets it up
-  ''' with SetUpMandate and shows its advice list.
+  ''' with SetUpMandate and shows its advice list. The messages of the start are cleared from
+  ''' Messenger.ShownMessages.
   ''' </summary>
   Friend Function StartWithAdviceMandate() As TestProgram
     Dim Program As New TestProgram
@@ -129,6 +130,7 @@ Friend Module AdviceFiles
     Program.Start()
     Program.MainWindow.OpenMandate(25)
     SetUpMandate(Program)
+    ixnoviaUniversal.Messenger.ShownMessages.Clear()
     Return Program
   End Function
 
