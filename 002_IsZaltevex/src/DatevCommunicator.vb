@@ -58,7 +58,7 @@ Friend Class DatevCommunicator
         Dim ExecutableFilename As String = _IsZaltevexSession.DatevSettings.DatevSettingsRow.DatevProgFolder & "\" & DATEVKREXPORTFILENAME
         ' E.g. adviser 1234 and client 5678 give "1234_5678_OPExport.csv". The tool writes this
         ' into WorkFolder.
-        Dim DatevOPFileName As String = _IsZaltevexSession.DatevSettings.DatevSettingsRow.DatevBeraterNo.ToString & "_" & _IsZaltevexSession.DatevSettings.DatevSettingsRow.MandateNo.ToString & "_" & DATEVOPFILENAME
+        Dim DatevOPFileName As String = _IsZaltevexSession.DatevSettings.DatevSettingsRow.DatevBeraterNo.ToString & "_" & _IsZaltevexSession.DatevSettings.DatevSettingsRow.MandateNo.ToString & "_" & DatevCommunicator.DATEVOPFILENAME
         Dim DatevOPFilePath As String = DatevSettings.WorkFolder & "\" & DatevOPFileName
 
         ' Values that may contain spaces are quoted, because Shell receives one command-line
