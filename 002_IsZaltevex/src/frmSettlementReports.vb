@@ -1161,6 +1161,7 @@ Friend Class frmSettlementReports
         If Successfull Then
             Try
                 _SettlementReports.DeleteSettlement(CurrentSettlement, True)
+                _IsZaltevexBase.Save(False, False)
                 ' The grid is rebound only when the last advice has been deleted.
                 If Not _SettlementReports.HasSettlements Then
                     Me.SetDataBindings(False)
@@ -1210,6 +1211,7 @@ Friend Class frmSettlementReports
         If Successfull Then
             Try
                 _SettlementReports.SetSettlementReportTotalStatusCompleted(CurrentSettlement)
+                _IsZaltevexBase.Save(False, False)
                 ' Refresh re-runs CellFormatting, so the status image follows the new status.
                 Me.DataGridviewSettlementReports.Refresh()
                 _Messenger.Message(915).Show()
@@ -1349,6 +1351,7 @@ Friend Class frmSettlementReports
             dlg.ShowDialog()
             dlg.Close()
             dlg.Dispose()
+            _IsZaltevexBase.Save(False, False)
             Me.DataGridviewSettlementReports.Refresh()
         End If
     End Sub
@@ -1385,7 +1388,7 @@ Friend Class frmSettlementReports
                             celmage = Me._TotalStatusImageList.Images(CInt(TotalStatusImageKey.Green))
                         Case TotalStatus.IsNew, TotalStatus.Working
                             celmage = Me._TotalStatusImageList.Images(CInt(TotalStatusImageKey.Yellow))
-                        ' Every TotalStatus value other than Complete, NotMapped and InProgress
+                        ' Every TotalStatus value other than Complete, IsNew and Working
                         ' falls through to red.
                         Case Else
                             celmage = Me._TotalStatusImageList.Images(CInt(TotalStatusImageKey.Red))
