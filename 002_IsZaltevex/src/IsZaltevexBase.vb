@@ -808,7 +808,7 @@ Friend Class IsZaltevexBase
 
   End Sub
   ''' <summary>
-  ''' Returns True only after a file given by the user was validated or copied in. An empty
+  ''' Returns True only after a file given by the user was validated. An empty
   ''' TriedLicenceFileName marks the first attempt and selects message 807 instead of 808.
   ''' </summary>
   Private Function GetLicence(ByVal TriedLicenceFileName As String) As Boolean
@@ -876,7 +876,7 @@ Friend Class IsZaltevexBase
 
                 GetLicence(LicenceFileName)
 
-                Return True
+                Return Licence.IsValid
               Else
                 LicenceFileName = ""
               End If
@@ -918,9 +918,9 @@ Friend Class IsZaltevexBase
     Return retVal
   End Function
   ''' <summary>
-  ''' A current licence file must exist, because it is first copied to the backup. If validation
-  ''' fails for any reason, the backup is copied back and read again. Errors from the file copies
-  ''' are not caught here.
+  ''' A current licence file is first copied to the backup. If validation fails for any reason, the
+  ''' backup is copied back (without one the new file is removed) and read again. Errors from the
+  ''' file copies are not caught here.
   ''' </summary>
   Friend Function GetNewLicence(ByVal NewLicenceFileName As String) As Boolean
     Dim IsValid = True
@@ -934,7 +934,7 @@ Friend Class IsZaltevexBase
       Dim LicBackupFileName = My.Application.Info.DirectoryPath + "\" + ISAVISBACKUPLICFILENAME
 
       'Bisherige Datei zum Backup kopieren
-      IO.File.Copy(LicfileName, LicBackupFileName, True)
+      If IO.File.Exists(LicfileName) Then IO.File.Copy(LicfileName, LicBackupFileName, True)
 
       'Lizenzdatei kopieren
       IO.File.Copy(NewLicenceFileName, LicfileName, True)
@@ -969,7 +969,7 @@ Friend Class IsZaltevexBase
 
       'Wenn fehlerhafte Datei, Backupdatei zurückkopieren.
       If IsValid = False Then
-        IO.File.Copy(LicBackupFileName, LicfileName, True)
+        If IO.File.Exists(LicBackupFileName) Then IO.File.Copy(LicBackupFileName, LicfileName, True) Else IO.File.Delete(LicfileName)
         IO.File.Delete(LicBackupFileName)
 
         'Lizenzinformationen neu einlesen

@@ -98,7 +98,7 @@ Friend Class frmGeneralSettings
         If Not _DoValidateEvents Then DoValidate = False
         If sender Is Nothing Then DoValidate = False
         If DoValidate Then
-            Dim ValidateResult As IsZaltevexBase.ValidateResult = _GeneralSettings.Validate(DirectCast(sender, TextBox), _ErrorProvider, True)
+            Dim ValidateResult As IsZaltevexBase.ValidateResult = _GeneralSettings.Validate(DirectCast(sender, TextBox), _ErrorProvider, False)
             ' A MessageID of -1 means the entry passed; otherwise the message is shown and
             ' cancelling keeps focus in the box.
             If ValidateResult.MessageID <> -1 Then
