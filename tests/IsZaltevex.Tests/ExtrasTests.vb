@@ -64,4 +64,58 @@ Public Class ExtrasTests
       Assert.Equal(0, Program.Base.Licence.CustomerNo)
     End Using
   End Sub
+
+  <Fact>
+  Public Sub InternalFunctions_OpenWithTheImperatorPasswordOnly_AndSetTheSwitches()
+    Using Program = StartWithMandate()
+      Dim Item = Program.MainWindow.ToolStripMenuItemInternalFunctions
+      Assert.False(Item.Available)
+      Item.Available = True
+
+      TestProgram.EnterText("Kaiser")
+      Messenger.Answers.Enqueue(MsgBoxResult.Ok)
+      Item.PerformClick()
+      Assert.Equal(703, Program.ShownIDs.Last)
+      Assert.False(Program.Base.ImperatorModusIsActive)
+
+      Dim DebugFolder = Path.Combine(Program.DataPath, "Debug")
+      Dim Tables As New List(Of String)
+      Dim ActiveWhileOpen = False
+      TestProgram.EnterText(Program.Base.ImperatorPassword)
+      TestProgram.AnswerDialog(Of frmInternalFunctions)(
+        Sub(f)
+          ActiveWhileOpen = Program.Base.ImperatorModusIsActive
+          For Each Button In {f.ButtonShowBaseDataSet, f.ButtonShowSessionDataset}
+            TestProgram.AnswerDialog(Of frmInternalTables)(
+              Sub(t)
+                t.ToolStripComboBoxTables.SelectedIndex = t.ToolStripComboBoxTables.Items.Count - 1
+                Tables.Add(CType(t.DataGridView1.DataSource, DataTable).DataSet.DataSetName)
+                t.Close()
+              End Sub)
+            Button.PerformClick()
+          Next
+          f.chkIgnoreLicence.Checked = False
+          f.CheckBoxLogDatevCalls.Checked = True
+          f.CheckBoxDoNoDeleteFTPFiles.Checked = True
+          f.CheckBoxCreateSettlementFileReadLog.Checked = True
+          Enter(f.TextBoxDebugImportFolder, DebugFolder, f.ButtonOKHoldImperator)
+          f.ButtonOKHoldImperator.PerformClick()
+        End Sub)
+      Item.PerformClick()
+      Assert.True(ActiveWhileOpen)
+      Assert.Equal({"dtsIsZaltevexBase", "dtsIsZaltevexSession"}, Tables.ToArray)
+      Assert.True(Program.Base.ImperatorModusIsActive)
+      Assert.EndsWith("[Imperator]", Program.MainWindow.Text)
+      Assert.False(Program.Base.Licence.IsToIgnore)
+      Assert.True(Program.Base.Session.LogDatevCalls AndAlso Program.Base.DoNoDeleteFTPFiles AndAlso Program.Base.CreateSettlementFileReadLog)
+
+      TestProgram.EnterText(Program.Base.ImperatorPassword)
+      TestProgram.AnswerDialog(Of frmInternalFunctions)(Sub(f) f.OK_Button.PerformClick())
+      Item.PerformClick()
+      Assert.False(Program.Base.ImperatorModusIsActive)
+
+      Program.Restart()
+      Assert.Equal(DebugFolder, Program.Base.Session.MandateSettings.DebugImportFolder)
+    End Using
+  End Sub
 End Class

@@ -51,12 +51,20 @@ Friend Module MandatePages
     Return New MandateProgram
   End Function
 
+  Private Function SettingsNode(Program As TestProgram, NodeText As String) As TreeNode
+    Return Program.MainWindow.MainTreeview1.Nodes(2).Nodes.Cast(Of TreeNode).Single(Function(n) n.Text = NodeText)
+  End Function
+
+  ''' <summary>The page of the node of that name below "Einstellungen".</summary>
+  Friend Function PageOf(Of T As Form)(Program As TestProgram, NodeText As String) As T
+    Return CType(CType(SettingsNode(Program, NodeText).Tag, MainTreeview.NodeTagInfo).Form, T)
+  End Function
+
   ''' <summary>Selects the node of that name below "Einstellungen" and returns its page.</summary>
   Friend Function ShowPage(Of T As Form)(Program As TestProgram, NodeText As String) As T
-    Dim Tree = Program.MainWindow.MainTreeview1
-    Tree.SelectedNode = Tree.Nodes(2).Nodes.Cast(Of TreeNode).Single(Function(n) n.Text = NodeText)
+    Program.MainWindow.MainTreeview1.SelectedNode = SettingsNode(Program, NodeText)
     Application.DoEvents()
-    Return CType(CType(Tree.SelectedNode.Tag, MainTreeview.NodeTagInfo).Form, T)
+    Return PageOf(Of T)(Program, NodeText)
   End Function
 
   ''' <summary>Types the text into the box and leaves it for the other control.</summary>
