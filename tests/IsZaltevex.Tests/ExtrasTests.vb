@@ -9,14 +9,17 @@ Public Class ExtrasTests
   Public Sub GeneralSettings_RefuseAProxyUserWithoutProxyAddress_CancelRejects_OkKeeps()
     Using Program As New TestProgram
       Program.Start()
+      Dim UserError = ""
       TestProgram.AnswerDialog(Of frmGeneralSettings)(
         Sub(d)
           Enter(d.txtProxyUserName, "benutzer", d.txtProxyPort)
+          UserError = ErrorText(d.txtProxyUserName)
           d.Cancel_Button.PerformClick()
         End Sub)
       Messenger.Answers.Enqueue(MsgBoxResult.Ok)
       Program.MainWindow.ToolStripMenuItemGeneralSettings.PerformClick()
       Assert.Equal({807, 810, 832}, Program.ShownIDs.ToArray)
+      Assert.Equal(MessageText(Program, 832), UserError)
       Assert.Equal("", Program.Base.GeneralSettings.GeneralSettingsRow.ProxyUserName)
 
       TestProgram.AnswerDialog(Of frmGeneralSettings)(
