@@ -154,6 +154,8 @@ Friend Class frmMain
         SplitContainer1.Panel2.Controls.Remove(OldPage)
       End If
     Next
+    ' Mono rechnet eine angedockte Seite mit AutoSize (frmPrireTroSettings) endlos neu aus; angedockt hat AutoSize keine Wirkung.
+    Page.AutoSize = False
     SplitContainer1.Panel2.Controls.Add(Page)
     Page.Show()
   End Sub
