@@ -236,7 +236,7 @@ Friend Class PriretroReader : Implements IDisposable
                 ' Nothing here.
                 If GoOn AndAlso Not _IsZaltevexSession.Parent.DoNoDeleteFTPFiles Then
                     'FTP-Files entfernen
-                    DeleteFTPFiles(FtpFiles_RA)
+                    DeleteFTPFiles(FtpFiles_RA.GetRange(0, DownloadedFiles.Count))
                 End If
             End If
         Catch ex As Exception
