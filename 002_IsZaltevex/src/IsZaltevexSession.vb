@@ -598,7 +598,7 @@ Friend Class IsZaltevexSession
                         ErrorDone = True
                         With ReturnValue
                             .MessageID = 882
-                            .LogicObject = Me.PriretroSettings
+                            .LogicObject = Me.DatevSettings
                         End With
                     End If
                 End If
@@ -610,7 +610,7 @@ Friend Class IsZaltevexSession
                         ErrorDone = True
                         With ReturnValue
                             .MessageID = 883
-                            .LogicObject = Me.PriretroSettings
+                            .LogicObject = Me.AccountSettings
                         End With
                     End If
                 End If
