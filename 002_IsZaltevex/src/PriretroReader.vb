@@ -1177,6 +1177,7 @@ Friend Class PriretroReader : Implements IDisposable
             .LieferantenNr = GetInt64FromRAWNumericValue(LineParts(2))
             .LieferantenName = LineParts(3).Trim
             .RechnungsNummerLieferant = LineParts(4).Trim
+            .RechnungsNrOpZuordnung = Regex.Replace(.RechnungsNummerLieferant, "[^0-9a-zA-Z$%&*+\-/]", "")
             .Rechnungsnummer = GetInt64FromRAWNumericValue(LineParts(5).Trim)
             .Rechnungsdatum = GetDateDatimeFromRAWDate(LineParts(6).Trim)
             .Waehrung = LineParts(7).Trim

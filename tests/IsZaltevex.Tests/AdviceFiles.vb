@@ -33,7 +33,8 @@ Friend Module AdviceFiles
                                 Optional MemberNo As Integer = MEMBERNO,
                                 Optional Decade As Integer = 5,
                                 Optional [Variant] As AdviceVariant = AdviceVariant.Valid,
-                                Optional SettlementDate As Date = #2/15/2023#) As String
+                                Optional SettlementDate As Date = #2/15/2023#,
+                                Optional Version As String = "1.3") As String
     Directory.CreateDirectory(Folder)
     Dim Body = "RA_" & Decade.ToString("00") & MemberNo.ToString("000000000")
     Dim ZipName = Path.Combine(Folder, Body & ".ZIP")
@@ -42,7 +43,7 @@ Friend Module AdviceFiles
     If File.Exists(ZipName) Then File.Delete(ZipName)
     Using Zip = ZipFile.Open(ZipName, ZipArchiveMode.Create)
       Using Writer As New StreamWriter(Zip.CreateEntry(Body & ".ASC").Open(), Encoding.GetEncoding(1252))
-        Writer.Write(AscText(MemberNo, DateFrom, DateTo, SettlementDate))
+        Writer.Write(AscText(MemberNo, DateFrom, DateTo, SettlementDate, Version))
       End Using
       Dim Pdf = AdvicePdf(MemberNo, Decade, DateFrom, DateTo, SettlementDate, [Variant])
       Using Stream = Zip.CreateEntry("ABR_" & MemberNo.ToString("000000000") & "_" & SettlementDate.Year & "_" & Decade.ToString("00") & ".pdf").Open()
@@ -52,10 +53,10 @@ Friend Module AdviceFiles
     Return ZipName
   End Function
 
-  Private Function AscText(MemberNo As Integer, DateFrom As Date, DateTo As Date, SettlementDate As Date) As String
+  Private Function AscText(MemberNo As Integer, DateFrom As Date, DateTo As Date, SettlementDate As Date, Version As String) As String
     Dim Booked = DateTo.ToString("yyyyMMdd")
     Return String.Join(vbCrLf,
-      "D;" & SettlementDate.ToString("yyyyMMdd") & ";RA;" & MemberNo & ";17;1.3",
+      "D;" & SettlementDate.ToString("yyyyMMdd") & ";RA;" & MemberNo & ";17;" & Version,
       "K;+4012345000009;+0000004711;Muster Lieferant GmbH;RE-2023-0815;+000000001;" & DateFrom.ToString("yyyyMMdd") &
         ";EUR;+000000000;+000000000;+000000000;+000010000;+000001900;+000000000;+000000000;+000011900;+000011900;+000000238;" & Booked,
       "K;+4012345000009;+0000004711;Muster Lieferant GmbH;RE-2023-0816;+000000002;" & DateFrom.AddDays(2).ToString("yyyyMMdd") &

@@ -14,7 +14,7 @@ Public Class BookingTests
   ''' OPOS_1001_56.csv with OpenItems, and whose accounts are set; then reads the advice ZIP from the
   ''' advice list's menu.
   ''' </summary>
-  Private Shared Function StartWithImportedAdvice(ParamArray OpenItems() As String) As TestProgram
+  Private Shared Function StartWithImportedAdvice(Version As String, ParamArray OpenItems() As String) As TestProgram
     Dim Program = StartWithAdviceMandate()
     Dim StandIns = Path.Combine(Path.GetDirectoryName(GetType(BookingTests).Assembly.Location), "Datev")
     Dim Session = Program.Base.Session
@@ -36,7 +36,7 @@ Public Class BookingTests
       .ClearanceAccount = 1590
       .UnmappablesAccount = 1599
     End With
-    TestProgram.ChooseFile(MakeAdviceZip(Path.Combine(Program.DataPath, "Eingang")))
+    TestProgram.ChooseFile(MakeAdviceZip(Path.Combine(Program.DataPath, "Eingang"), Version:=Version))
     AdviceList(Program).ToolStripMenuItemReadSettlementManually.PerformClick()
     Application.DoEvents()
     Return Program
@@ -51,7 +51,7 @@ Public Class BookingTests
 
   <Fact>
   Public Sub Booking_WithoutMatchingOpenItems_BooksOnTheUnmappablesAccount_AndImportsIntoDatev()
-    Using Program = StartWithImportedAdvice("70001;-500,00;RE-2023-0999;01.02.2023;3400;19,00;Anderer Lieferant")
+    Using Program = StartWithImportedAdvice("1.3", "70001;-500,00;RE-2023-0999;01.02.2023;3400;19,00;Anderer Lieferant")
       Dim Proposal = ""
       Dim OpenAfter904 = False
       Messenger.Answers.Enqueue(MsgBoxResult.Ok)   ' 904
@@ -99,9 +99,11 @@ Public Class BookingTests
     End Using
   End Sub
 
-  <Fact>
-  Public Sub Booking_WithPayableRows_StopsAtBilling_AndRemovesTheBatch()
-    Using Program = StartWithImportedAdvice("70001;-119,00;RE-2023-0815;01.02.2023;3400;19,00;Muster Lieferant",
+  <Theory>
+  <InlineData("1.3")>
+  <InlineData("1.5")>
+  Public Sub Booking_WithPayableRows_StopsAtBilling_AndRemovesTheBatch(Version As String)
+    Using Program = StartWithImportedAdvice(Version, "70001;-119,00;RE-2023-0815;01.02.2023;3400;19,00;Muster Lieferant",
                                             "70001;-59,50;RE-2023-0816;03.02.2023;3400;19,00;Muster Lieferant")
       Messenger.Answers.Enqueue(MsgBoxResult.Ok)   ' 887 (no viewer for the log)
       Book(Program, Sub(d)
