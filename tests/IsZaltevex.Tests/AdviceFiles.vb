@@ -114,12 +114,8 @@ Friend Module AdviceFiles
     End With
   End Sub
 
-  ''' <summary>
-  ''' Starts the program on a data folder whose base database lists mandate 25, opens it, sets it up
-  ''' with SetUpMandate and shows its advice list. The messages of the start are cleared from
-  ''' Messenger.ShownMessages.
-  ''' </summary>
-  Friend Function StartWithAdviceMandate() As TestProgram
+  ''' <summary>Starts the program on a data folder whose base database lists mandate 25 "Muster (4711)".</summary>
+  Friend Function StartWithListedMandate() As TestProgram
     Dim Program As New TestProgram
     Program.Start()
     Dim Row = Program.Base.DataSet.tabMandateList.NewtabMandateListRow
@@ -129,6 +125,16 @@ Friend Module AdviceFiles
     Program.Base.DataSet.tabMandateList.AddtabMandateListRow(Row)
     Program.Close()
     Program.Start()
+    Return Program
+  End Function
+
+  ''' <summary>
+  ''' Starts the program on a data folder whose base database lists mandate 25, opens it, sets it up
+  ''' with SetUpMandate and shows its advice list. The messages of the start are cleared from
+  ''' Messenger.ShownMessages.
+  ''' </summary>
+  Friend Function StartWithAdviceMandate() As TestProgram
+    Dim Program = StartWithListedMandate()
     Program.MainWindow.OpenMandate(25)
     SetUpMandate(Program)
     ixnoviaUniversal.Messenger.ShownMessages.Clear()

@@ -3,20 +3,6 @@
 ''' </summary>
 Public Class StartTests
 
-  ''' <summary>A data folder whose base database lists mandate 25 "Muster (4711)".</summary>
-  Private Shared Function StartWithListedMandate() As TestProgram
-    Dim Program As New TestProgram
-    Program.Start()
-    Dim Row = Program.Base.DataSet.tabMandateList.NewtabMandateListRow
-    Row.MandateID = 25
-    Row.MandateName = "Muster"
-    Row.MandateNo = 4711
-    Program.Base.DataSet.tabMandateList.AddtabMandateListRow(Row)
-    Program.Close()
-    Program.Start()
-    Return Program
-  End Function
-
   Private Shared Function MandateEntries(Program As TestProgram) As List(Of String)
     Return Program.Base.MandateSelectionListView.Cast(Of DataRowView).Select(Function(r) CStr(r("Entry"))).ToList
   End Function
