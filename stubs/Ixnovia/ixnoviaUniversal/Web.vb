@@ -1,9 +1,10 @@
 ' Kleiner funktionierender Ersatz für den Teil "Web" der Hilfsbibliothek des Herstellers (ixnoviaUniversal):
 ' steht für den Lizenz- und Abrechnungsserver des Herstellers. Er verweigert jede Anmeldung und jede neue Mandanten-ID;
-' Abrechnungen gelten als unbezahlt (Ausnahme), außer ein Test setzt BillingAccepted = True.
+' Abrechnungen gelten als unbezahlt (Ausnahme).
 Namespace ixnoviaUniversal.Web
     Public Class WebServices
         Private Const REFUSED As String = "Der ixnovia-Lizenzserver verweigert die Anfrage (Ersatz ohne Lizenzserver)."
+        Private Const UNPAID As String = "Abrechnung abgelehnt: Lizenz nicht bezahlt (Ersatz ohne Abrechnungsserver)."
 
         Public Structure AuthentificateCustomerResult
             Public ServerDateTime As Date
@@ -21,10 +22,6 @@ Namespace ixnoviaUniversal.Web
             Public ValidToVersionExceeded As Boolean
         End Structure
 
-        ''' <summary>Nur für Tests: True = Abrechnungsaufrufe werden angenommen und im Speicher gehalten.</summary>
-        Public Shared Property BillingAccepted As Boolean
-        Private Shared ReadOnly _BillingInfos As New List(Of BillingInfo)
-
         Public Sub New(CustomerNo As Integer, SerialNo As String, ProgramVersion As String, User As String, Password As String,
                        Proxy As System.Net.WebProxy, Timeout As Integer)
         End Sub
@@ -38,23 +35,11 @@ Namespace ixnoviaUniversal.Web
         End Function
 
         Public Function GetBillingInfo(Year As Integer, Month As Integer, MandateID As Integer, DataObjectID As Integer) As List(Of BillingInfo)
-            CheckBillingAccepted()
-            Return _BillingInfos.Where(Function(i) i.Year = Year AndAlso i.Month = Month AndAlso i.MandateID = MandateID AndAlso i.DataObjectID = DataObjectID).ToList
+            Throw New System.Net.WebException(UNPAID)
         End Function
 
-        ''' <summary>Ersetzt je Mandant, Datenobjekt, Jahr und Monat den gespeicherten Eintrag.</summary>
         Public Sub WriteBillingInfo(Infos As List(Of BillingInfo))
-            CheckBillingAccepted()
-            For Each Info In Infos
-                _BillingInfos.RemoveAll(Function(i) i.Year = Info.Year AndAlso i.Month = Info.Month AndAlso i.MandateID = Info.MandateID AndAlso i.DataObjectID = Info.DataObjectID)
-                _BillingInfos.Add(Info)
-            Next
-        End Sub
-
-        Private Shared Sub CheckBillingAccepted()
-            If Not BillingAccepted Then
-                Throw New System.Net.WebException("Abrechnung abgelehnt: Lizenz nicht bezahlt (Ersatz ohne Abrechnungsserver).")
-            End If
+            Throw New System.Net.WebException(UNPAID)
         End Sub
     End Class
 
@@ -62,9 +47,6 @@ Namespace ixnoviaUniversal.Web
         ''' <param name="Reserved">wird immer mit 0 übergeben.</param>
         Public Sub New(MandateID As Integer, DataObjectID As Integer, Year As Integer, Month As Integer, BookingDate As Date, Reserved As Integer, BillingBookings As Integer)
             Me.MandateID = MandateID
-            Me.DataObjectID = DataObjectID
-            Me.Year = Year
-            Me.Month = Month
             Me.BookingDate = BookingDate
             Me.BillingBookings = BillingBookings
         End Sub
@@ -72,8 +54,5 @@ Namespace ixnoviaUniversal.Web
         Public ReadOnly Property MandateID As Integer
         Public ReadOnly Property BookingDate As Date
         Public ReadOnly Property BillingBookings As Integer
-        Friend ReadOnly Property DataObjectID As Integer
-        Friend ReadOnly Property Year As Integer
-        Friend ReadOnly Property Month As Integer
     End Class
 End Namespace
