@@ -130,7 +130,7 @@ Friend Class PriretroReader : Implements IDisposable
             End If
 
             _IsZaltevexSession.Log.AddLogEntry(ErrorLogLevels.Information, "Abruf von Zahlungsavisen von RAW-Server")
-            _IsZaltevexSession.Log.AddLogEntry(ErrorLogLevels.Information, "Datum / Uhrzeit: " & Format(Now, "dd.MM.yyyy hh:mm"))
+            _IsZaltevexSession.Log.AddLogEntry(ErrorLogLevels.Information, "Datum / Uhrzeit: " & Format(Now, "dd.MM.yyyy HH:mm"))
 
             'Vrbindung mit RAW-Server nur Herstellen, wenn kein Debug-Import aktiri ist
             If Not DoDebugImport Then

@@ -426,7 +426,7 @@ Friend Class SettlementReports
             Throw New SettlementReportShowDocException("Keine gültige ID ausgewählt")
         End If
 
-        Process.Start("explorer.exe", settlementReport.ArchiveFolder)
+        Process.Start("explorer.exe", """" & settlementReport.ArchiveFolder & """")
 
     End Sub
 

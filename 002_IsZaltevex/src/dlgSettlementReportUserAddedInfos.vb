@@ -78,10 +78,13 @@ Friend Class dlgSettlementReportUserAddedInfos
         Date.TryParse(TextBoxPaymentDate.Text.Trim, PaymentDate)
         Date.TryParse(TextBoxDatevImportedDate.Text.Trim, DatevImportedDate)
 
+        ' Only the import date and "mapped complete" decide the status; without a change to them the
+        ' status stays as it is (e.g. "Fertig" set by hand, or "in Bearbeitung" after reading).
+        Dim StatusInfosChanged As Boolean = _SettlementReport.DatevImportedDate <> DatevImportedDate.Date OrElse _SettlementReport.MappedComplete <> CheckBoxMappedComplete.Checked
         _SettlementReport.PaymentDate = PaymentDate.Date
         _SettlementReport.DatevImportedDate = DatevImportedDate.Date
         _SettlementReport.MappedComplete = CheckBoxMappedComplete.Checked
-        _SettlementReports.SetTotalStatus(_SettlementReport)
+        If StatusInfosChanged Then _SettlementReports.SetTotalStatus(_SettlementReport)
 
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()

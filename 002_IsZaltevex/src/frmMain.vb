@@ -19,15 +19,18 @@ Friend Class frmMain
   End Sub
   ''' <summary>
   ''' Init raises SessionChanged(-1) at its end, so the handlers must be in place before.
-  ''' Returns False when the program must end.
+  ''' Returns False when the program must end; the base is then disposed, which releases the
+  ''' database lock (a cancelled start-up runs no Shutdown handler).
   ''' </summary>
   Friend Function InitBase() As Boolean
     Try
       _Base.Init()
     Catch ex As IsZaltevexBase.ConverterInitUserAbortedException
+      _Base.Dispose()
       Return False
     Catch ex As IsZaltevexBase.ConverterInitFailedException
       MsgBox(ex.Message, MsgBoxStyle.Critical, _Base.ProductName)
+      _Base.Dispose()
       Return False
     End Try
     FillMandateList()
@@ -141,22 +144,21 @@ Friend Class frmMain
     ShowPage(CType(e.Node.Tag, MainTreeview.NodeTagInfo).Form)
   End Sub
   ''' <summary>
-  ''' Puts the page of a tree node into the right pane; Nothing shows the empty page.
+  ''' Puts the page of a tree node into the right pane; Nothing shows the empty page. The other
+  ''' pages stay in the pane, hidden: Mono raises no VisibleChanged/Shown for a page that is added
+  ''' again, so its checks and events would stay off. A disposed page leaves the pane by itself.
   ''' </summary>
   Private Sub ShowPage(Page As Form)
     If Page Is Nothing Then
       If _EmptyForm Is Nothing OrElse _EmptyForm.IsDisposed Then _EmptyForm = New frmEmpty
       Page = _EmptyForm
     End If
-    For Each OldPage As Control In SplitContainer1.Panel2.Controls.Cast(Of Control).ToList
-      If OldPage IsNot Page Then
-        OldPage.Hide()
-        SplitContainer1.Panel2.Controls.Remove(OldPage)
-      End If
+    For Each OldPage As Control In SplitContainer1.Panel2.Controls
+      If OldPage IsNot Page Then OldPage.Hide()
     Next
     ' Mono rechnet eine angedockte Seite mit AutoSize (frmPrireTroSettings) endlos neu aus; angedockt hat AutoSize keine Wirkung.
     Page.AutoSize = False
-    SplitContainer1.Panel2.Controls.Add(Page)
+    If Not SplitContainer1.Panel2.Controls.Contains(Page) Then SplitContainer1.Panel2.Controls.Add(Page)
     Page.Show()
   End Sub
   Private Sub _Session_LogicObjectGUINeeded(LogicObject As Object) Handles _Session.LogicObjectGUINeeded
@@ -227,8 +229,18 @@ Friend Class frmMain
   Private Sub ToolStripMenuItemExit_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItemExit.Click
     Me.Close()
   End Sub
+  ''' <summary>
+  ''' Closing checks only the field with the focus, as .NET does: the focus leaves it for the tree.
+  ''' Mono's Form checks every field of the shown page here, and each page again when Unload closes
+  ''' it, unless the page is hidden first (a hidden page switches its checks off).
+  ''' </summary>
+  Public Overrides Function ValidateChildren() As Boolean
+    ActiveControl = MainTreeview1
+    Return True
+  End Function
   Private Sub frmMain_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
     SaveData()
+    ShowPage(Nothing)
     MainTreeview1.Unload()
   End Sub
 #End Region

@@ -695,6 +695,8 @@ Friend Class frmSettlementReports
             If Successfull Then
                 Dim dg As DataGridview = Me.DataGridviewSettlementReports
                 With dg
+                    ' Hidden until ShowControls: Mono fails to paint a grid scrolled right without columns.
+                    .Visible = False
                     .DataSource = Nothing
                     .Rows.Clear()
                     .Columns.Clear()
@@ -822,6 +824,8 @@ Friend Class frmSettlementReports
             If Successfull Then
                 Dim dg As DataGridview = Me.DataGridviewSettlementReports
                 With dg
+                    ' Hidden until ShowControls: Mono fails to paint a grid scrolled right without columns.
+                    .Visible = False
                     .DataSource = Nothing
                     .Rows.Clear()
                     .Columns.Clear()
@@ -1043,7 +1047,7 @@ Friend Class frmSettlementReports
                 Successfull = False
 
                 Dim fd As OpenFileDialog = New OpenFileDialog With {
-                    .Filter = "ZIP-Dateien (*.zip)|*.zip|Alle Dateien(*.*)|*.*",
+                    .Filter = "ZIP-Dateien (*.zip)|*.zip;*.ZIP|Alle Dateien(*.*)|*.*",
                     .Title = "Abrechungs-Datei auswählen",
                     .Multiselect = True,
                     .CheckFileExists = True
@@ -1060,6 +1064,8 @@ Friend Class frmSettlementReports
             If Successfull Then
                 Dim dg As DataGridview = Me.DataGridviewSettlementReports
                 With dg
+                    ' Hidden until ShowControls: Mono fails to paint a grid scrolled right without columns.
+                    .Visible = False
                     .DataSource = Nothing
                     .Rows.Clear()
                     .Columns.Clear()

@@ -172,8 +172,28 @@ Public Class AdviceListTests
   End Sub
 
   <Fact>
+  Public Sub ProcessingInfo_WithoutImportDateOrMappedComplete_KeepsTheStatus()
+    Using Program = StartWithAdvices()
+      SelectAdvice(Program, 5)
+      TestProgram.AnswerDialog(Of dlgSettlementReportUserAddedInfos)(
+        Sub(d)
+          d.TextBoxPaymentDate.Text = "20.02.2023"
+          d.OK_Button.PerformClick()
+        End Sub)
+      AdviceList(Program).ToolStripButtonSettlementReportUserAddedInfos.PerformClick()
+      Assert.Equal(#2/20/2023#, Advice(Program, 5).PaymentDate)
+      Assert.Equal(TotalStatus.Working, CType(Advice(Program, 5).TotalStatus, TotalStatus))
+      AdviceList(Program).ToolStripButtonResetFilter.PerformClick()
+      Assert.Equal({5}, ListedDecades(Program))
+    End Using
+  End Sub
+
+  <Fact>
   Public Sub Filters_NarrowTheList_AndReset()
     Using Program = StartWithAdvices(Two:=True)
+      ' After a visit to another page the list still filters.
+      ShowPage(Of frmDatevSettings)(Program, "Datev")
+      Program.MainWindow.MainTreeview1.SelectedNode = Program.MainWindow.MainTreeview1.Nodes(1)
       Dim List = AdviceList(Program)
       Assert.Equal({5, 33}, ListedDecades(Program))
 
@@ -237,8 +257,10 @@ Public Class AdviceListTests
       While Not File.Exists(OpenedLog) AndAlso Now < Until
         Threading.Thread.Sleep(100)
       End While
-      ' The folder is passed unquoted; Mono drops its backslashes on the way to the stand-in.
-      Assert.Equal("explorer.exe " & Advice(Program, 5).ArchiveFolder.Replace("\", ""), File.ReadAllText(OpenedLog).TrimEnd)
+      ' The folder arrives whole; the stand-in records it in this machine's form.
+      Dim Opened = File.ReadAllText(OpenedLog).TrimEnd
+      Assert.Equal("explorer.exe " & Advice(Program, 5).ArchiveFolder.Replace("\", "/"), Opened)
+      Assert.True(Directory.Exists(Opened.Substring("explorer.exe ".Length)))
       Assert.Empty(Messenger.ShownMessages)
     End Using
   End Sub

@@ -149,8 +149,8 @@ Public Class FtpFetchTests
       Assert.Equal("Kontierung", Program.MainWindow.MainTreeview1.SelectedNode.Text)
       Assert.Equal({878, 881, 882, 883}, Program.ShownIDs.ToArray)
 
-      ' The user completes the page (closing checks its fields again).
-      Dim Page = CType(Program.MainWindow.SplitContainer1.Panel2.Controls(0), frmAccountSettings)
+      ' The user completes the page.
+      Dim Page = PageOf(Of frmAccountSettings)(Program, "Kontierung")
       Page.ActiveControl = Page.txtBoxUnmappablesAccount
       Page.txtBoxUnmappablesAccount.Text = "1590"
       Page.ActiveControl = Page.txtBoxClearanceAccount

@@ -2,12 +2,10 @@ Imports System.Reflection
 
 ''' <summary>
 ''' The program started on a data folder whose mandate list holds mandate 25, with that mandate
-''' open. The settings pages check their fields again when the main window closes (Mono validates
-''' all of a closing window's fields), so the program leaves them for the advice list first.
+''' open.
 ''' </summary>
 Friend Class MandateProgram
   Inherits TestProgram
-  Implements IDisposable
 
   Friend Sub New()
     Start()
@@ -21,23 +19,11 @@ Friend Class MandateProgram
     MainWindow.OpenMandate(25)
   End Sub
 
-  Private Sub LeavePage()
-    If MainWindow IsNot Nothing AndAlso MainWindow.MainTreeview1.Nodes.Count > 1 Then
-      MainWindow.MainTreeview1.SelectedNode = MainWindow.MainTreeview1.Nodes(1)
-    End If
-  End Sub
-
   ''' <summary>Ends the program (which saves), starts it again and opens the mandate.</summary>
   Friend Sub Restart()
-    LeavePage()
     Close()
     Start()
     MainWindow.OpenMandate(25)
-  End Sub
-
-  Public Shadows Sub Dispose() Implements IDisposable.Dispose
-    LeavePage()
-    MyBase.Dispose()
   End Sub
 End Class
 

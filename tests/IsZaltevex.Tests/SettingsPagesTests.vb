@@ -43,6 +43,37 @@ Public Class SettingsPagesTests
   End Sub
 
   <Fact>
+  Public Sub PriretroPage_ShownAgain_StillRefusesCustomerNo0()
+    Using Program = StartWithMandate()
+      ShowPage(Of frmPrireTroSettings)(Program, "Priretro")
+      ShowPage(Of frmDatevSettings)(Program, "Datev")
+      Dim Page = ShowPage(Of frmPrireTroSettings)(Program, "Priretro")
+      Messenger.ShownMessages.Clear()
+      Enter(Page.txtBoxPriretroCustomerNo, "1234567", Page.txtBoxFTPRootDirectory)
+      Messenger.Answers.Enqueue(MsgBoxResult.Ok)
+      Enter(Page.txtBoxPriretroCustomerNo, "0", Page.txtBoxFTPRootDirectory)
+      Assert.Equal({877}, Program.ShownIDs.ToArray)
+      Assert.Equal(MessageText(Program, 877), ErrorText(Page.txtBoxPriretroCustomerNo))
+    End Using
+  End Sub
+
+  <Fact>
+  Public Sub ClosingFromTheDatevPage_ChecksOnlyTheFieldWithTheFocus_AndSaves()
+    Using Program = StartWithMandate()
+      Dim Page = ShowPage(Of frmDatevSettings)(Program, "Datev")
+      Enter(Page.txtBoxMandateName, "Neuer Name", Page.txtBoxMandateNo)
+      Messenger.ShownMessages.Clear()
+      ' OK for every box that closing might show; only the focused field's box is expected.
+      For Each Box In Enumerable.Range(1, 12)
+        Messenger.Answers.Enqueue(MsgBoxResult.Ok)
+      Next
+      Program.Close()
+      Assert.Equal({846}, Program.ShownIDs.ToArray)
+      Assert.Contains("<MandateName>Neuer Name</MandateName>", File.ReadAllText(Path.Combine(Program.DataPath, "25.XML")))
+    End Using
+  End Sub
+
+  <Fact>
   Public Sub DatevPage_RefusesBeraterNo12_PicksFolders_AndKeepsTheSettings()
     Using Program = StartWithMandate()
       Dim Page = ShowPage(Of frmDatevSettings)(Program, "Datev")

@@ -19,13 +19,14 @@ Public Class StartTests
   End Sub
 
   <Fact>
-  Public Sub CancelAtLicenceQuestion_EndsTheStart()
+  Public Sub CancelAtLicenceQuestion_EndsTheStart_AndReleasesTheDatabase()
     Using Program As New TestProgram
       Program.Base = New IsZaltevexBase
       Program.MainWindow = New frmMain(Program.Base)
       ixnoviaUniversal.Messenger.Answers.Enqueue(MsgBoxResult.Cancel)
       Microsoft.Win32.Registry.CurrentUser.CreateSubKey(IsZaltevexBase.REGISTRYPATH).SetValue("DataPath", Program.DataPath)
       Assert.False(Program.MainWindow.InitBase())
+      Assert.False(File.Exists(Path.Combine(Program.DataPath, "IsZaltevexLock.xml")))
     End Using
   End Sub
 
@@ -37,7 +38,7 @@ Public Class StartTests
       Dim Tree = Program.MainWindow.MainTreeview1
       Assert.Equal({"Muster (0)", "Avisenliste", "Einstellungen"}, Tree.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray)
       Assert.Equal({"Priretro", "Datev", "Kontierung"}, Tree.Nodes(2).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray)
-      Assert.IsType(Of frmSettlementReports)(Program.MainWindow.SplitContainer1.Panel2.Controls(0))
+      Assert.IsType(Of frmSettlementReports)(Program.MainWindow.SplitContainer1.Panel2.Controls.Cast(Of Control).Single(Function(p) p.Visible))
       Assert.True(File.Exists(Path.Combine(Program.DataPath, "25.XML")))
 
       Program.Base.Session.DatevSettings.DatevSettingsRow.MandateName = "Umbenannt"

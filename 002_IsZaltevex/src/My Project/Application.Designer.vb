@@ -16,6 +16,7 @@ Namespace My
     End Sub
 
     Private Sub MyApplication_Startup(sender As Object, e As Global.Microsoft.VisualBasic.ApplicationServices.StartupEventArgs) Handles Me.Startup
+      Global.System.Windows.Forms.Application.AddMessageFilter(New MessageBoxCharFilter)
       Try
         _Base = New IsZaltevexBase
       Catch ex As ApplicationException
