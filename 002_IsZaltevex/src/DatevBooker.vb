@@ -263,8 +263,7 @@ Friend Class DatevBooker
 
             result.Settlement = Settlement
 
-            result.HasErrorsOrWarnings = _IsZaltevexSession.Log.HasWarnings Or _IsZaltevexSession.Log.HasWarnings
-            result.HasErrorsOrWarnings = False
+            result.HasErrorsOrWarnings = _IsZaltevexSession.Log.HasErrors Or _IsZaltevexSession.Log.HasWarnings
             _IsZaltevexSession.OnProcessComplete()
 
         Catch ex As Exception
@@ -331,11 +330,11 @@ Friend Class DatevBooker
 
             Dim ScontoInfo As dtsIsZaltevexSession.tabSettlementReportHeaderScontoInfosRow
             ScontoInfo = Nothing
-            ' A header without sconto info is recognised only through this German framework
-            ' message. Any other message, including the same error raised under another
-            ' framework language, is rethrown and aborts the booking.
+            ' A header without sconto info leaves ScontoInfo at Nothing. Any other
+            ' InvalidOperationException without this German framework message is rethrown
+            ' and aborts the booking.
             Try
-                ScontoInfo = _IsZaltevexSession.DataSet.tabSettlementReportHeaderScontoInfos.Where(Function(e) e.RowState <> DataRowState.Deleted AndAlso e.SettlementReportHeaderID = ReportHeader.ID).First
+                ScontoInfo = _IsZaltevexSession.DataSet.tabSettlementReportHeaderScontoInfos.Where(Function(e) e.RowState <> DataRowState.Deleted AndAlso e.SettlementReportHeaderID = ReportHeader.ID).FirstOrDefault
             Catch ex As InvalidOperationException
                 If Not ex.Message.Contains("Sequenz enthält keine Elemente") Then
                     Throw
@@ -471,8 +470,7 @@ Friend Class DatevBooker
                             debitText &= ReportHeader.LieferantenName
 
                             If ScontoInfo.InvalidateInfo.Length > 0 Then
-                                debitText &= "*" & debitText
-                                scontoInvalidItems += 1
+                                debitText = "*" & debitText
                             End If
                             If debitText.Length > 60 Then debitText = debitText.Substring(0, 60)
                             createdBooking = _IsZaltevexSession.DataSet.tabDatevBookings.NewtabDatevBookingsRow
@@ -714,6 +712,8 @@ Friend Class DatevBooker
                     Throw New DatevBookerException("Saldo Skontokonto Regelsteuersatz stimmt nicht.")
                 End If
             End If
+        Catch ex As DatevBookerException
+            Throw
         Catch ex As Exception
             Return
         End Try

@@ -56,7 +56,7 @@ Public Class BookingTests
       Dim OpenAfter904 = False
       Messenger.Answers.Enqueue(MsgBoxResult.Ok)   ' 904
       Messenger.Answers.Enqueue(MsgBoxResult.Ok)   ' 907
-      Messenger.Answers.Enqueue(MsgBoxResult.Ok)   ' 918
+      Messenger.Answers.Enqueue(MsgBoxResult.Ok)   ' 917
       Messenger.Answers.Enqueue(MsgBoxResult.Ok)   ' 887 (no viewer for the log)
       Dim Started = Now
       Book(Program, Sub(d)
@@ -71,7 +71,7 @@ Public Class BookingTests
 
       Assert.Equal("ISprt #5, 01.02.23-10.02.23", Proposal)
       Assert.True(OpenAfter904)
-      Assert.Equal({904, 907, 918}, Program.ShownIDs.Where(Function(id) id >= 900).ToArray)
+      Assert.Equal({904, 907, 917}, Program.ShownIDs.Where(Function(id) id >= 900).ToArray)
       Assert.True(File.Exists(Path.Combine(Program.DataPath, "Arbeit", "1001_56_OPExport.csv")))
       Dim Archive = Path.Combine(Program.DataPath, "Archiv", "2023", "2")
       Dim Batch = File.ReadAllLines(Path.Combine(Program.DataPath, "Export", "EXTF_1001_56_RA_05000012345.csv"), Encoding.GetEncoding(1252))
