@@ -87,6 +87,10 @@ Friend Class DatevCommunicator
             _IsZaltevexSession.Log.AddLogEntry(ErrorLogLevels.Information, "Debug-Information. Aufruf Datev Krexport.exeerfolgt mit folgenden Parametern:" & vbNewLine & ExecutableFilename)
         End If
 
+        If File.Exists(DatevOPFilePath) = True Then
+            File.Delete(DatevOPFilePath)
+        End If
+
         Try
             ' With Wait True, Shell does not throw on timeout (milliseconds); it just returns. A
             ' timed-out or failed export is caught only by the file check below.
@@ -320,7 +324,7 @@ Friend Class DatevCommunicator
         End If
 
         Dim DatevKrStapVExecutable As String = DatevSettings.DatevProgFolder & "\" & DATEVKRSTAPVEXEFILENAME
-        Dim KrStapvCall As String = DatevKrStapVExecutable & " -p""" & WorkFolder & """ -l" & WorkFolder & " -d" & DatevExportFilesForCommandline
+        Dim KrStapvCall As String = DatevKrStapVExecutable & " -p""" & WorkFolder & """ -l""" & WorkFolder & """ -d" & DatevExportFilesForCommandline
         If _IsZaltevexSession.LogDatevCalls = True Then
             _IsZaltevexSession.Log.AddLogEntry(ErrorLogLevels.Information, "Debug-Information. Aufruf Datev KrStapV.exeerfolgt mit folgenden Parametern:" & vbNewLine & KrStapvCall)
         End If

@@ -49,9 +49,12 @@ Public Class BookingTests
     Application.DoEvents()
   End Sub
 
-  <Fact>
-  Public Sub Booking_WithoutMatchingOpenItems_BooksOnTheUnmappablesAccount_AndImportsIntoDatev()
+  <Theory>
+  <InlineData("Export")>
+  <InlineData("Datev Export")>
+  Public Sub Booking_WithoutMatchingOpenItems_BooksOnTheUnmappablesAccount_AndImportsIntoDatev(ExportFolder As String)
     Using Program = StartWithImportedAdvice("1.3", "70001;-500,00;RE-2023-0999;01.02.2023;3400;19,00;Anderer Lieferant")
+      Program.Base.Session.DatevSettings.DatevSettingsRow.ExportFolder = Directory.CreateDirectory(Path.Combine(Program.DataPath, ExportFolder)).FullName
       Dim Proposal = ""
       Dim OpenAfter904 = False
       Messenger.Answers.Enqueue(MsgBoxResult.Ok)   ' 904
@@ -74,7 +77,7 @@ Public Class BookingTests
       Assert.Equal({904, 907, 917}, Program.ShownIDs.Where(Function(id) id >= 900).ToArray)
       Assert.True(File.Exists(Path.Combine(Program.DataPath, "Arbeit", "1001_56_OPExport.csv")))
       Dim Archive = Path.Combine(Program.DataPath, "Archiv", "2023", "2")
-      Dim Batch = File.ReadAllLines(Path.Combine(Program.DataPath, "Export", "EXTF_1001_56_RA_05000012345.csv"), Encoding.GetEncoding(1252))
+      Dim Batch = File.ReadAllLines(Path.Combine(Program.DataPath, ExportFolder, "EXTF_1001_56_RA_05000012345.csv"), Encoding.GetEncoding(1252))
       Assert.Equal(Batch, File.ReadAllLines(Path.Combine(Archive, "EXTF_1001_56_RA_05000012345.csv"), Encoding.GetEncoding(1252)))
       Assert.StartsWith("""EXTF"";", Batch(0))
       Assert.Contains("ISprt #5, 01.02.23-10.02.23", Batch(0))
@@ -82,7 +85,7 @@ Public Class BookingTests
       Assert.StartsWith("116,62;""S"";"""";;;"""";1599;1590;", Batch(2))
       Assert.StartsWith("2,38;""S"";"""";;;"""";1599;3736;", Batch(3))
       Assert.True(File.Exists(Path.Combine(Archive, "1001_56_RA_05000012345_KRSVPROT.HTM")))
-      Assert.False(File.Exists(Path.Combine(Program.DataPath, "Export", "KRSVPROT.HTM")))
+      Assert.False(File.Exists(Path.Combine(Program.DataPath, ExportFolder, "KRSVPROT.HTM")))
       Assert.Contains("Die Buchungsdatei wurde erfolgreich an Datev-Rewe übergeben.",
                       File.ReadAllText(Path.Combine(Archive, "LOG_1001_56_RA_05000012345.txt"), Encoding.GetEncoding(1252)))
 
