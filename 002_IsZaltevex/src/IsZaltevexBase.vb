@@ -189,7 +189,7 @@ Friend Class IsZaltevexBase
           Case CMDLINEIGNORELICENCE
             Licence.IsToIgnore = True
           Case CMDLINESTARTWITHOUTMANDATESELECT
-            _FirstMandateAutoLoad = False
+            _FirstMandateAutoLoad = True
         End Select
       Next
 
@@ -492,7 +492,7 @@ Friend Class IsZaltevexBase
   Friend ReadOnly Property HasMandates() As Boolean
     Get
       Dim Result = False
-      If Me.DataSet.tabMandateList.Count = 0 Then
+      If Me.DataSet.tabMandateList.Count > 0 Then
         Result = True
       End If
       Return Result
@@ -621,7 +621,7 @@ Friend Class IsZaltevexBase
 
     Dim SessionChangingForm As frmSessionChanging = Nothing
 
-    RaiseEvent SessionChanging(_FirstMandateAutoLoad)
+    RaiseEvent SessionChanging(_IsZaltevexSession Is Nothing)
 
     Try
       If Not _IsZaltevexSession Is Nothing Then
@@ -684,6 +684,11 @@ Friend Class IsZaltevexBase
       If TypeOf ex Is IsZaltevexSession.MandateLockedException Then
         'Nothing to do
         ErrHandled = True
+      End If
+
+      If ErrHandled AndAlso Not _IsZaltevexSession Is Nothing Then
+        AddSessionHandlers()
+        _IsZaltevexSession.EnableProgressForms = True
       End If
 
       If Not ErrHandled Then

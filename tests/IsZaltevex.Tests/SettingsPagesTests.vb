@@ -126,6 +126,28 @@ Public Class SettingsPagesTests
   End Sub
 
   <Fact>
+  Public Sub MandateName_AfterASwitchToALockedMandate_StillRenamesTheMandateList()
+    Using Program = StartWithMandate()
+      Dim Row = Program.Base.DataSet.tabMandateList.NewtabMandateListRow
+      Row.MandateID = 26
+      Row.MandateName = "Gesperrt"
+      Row.MandateNo = 26
+      Program.Base.DataSet.tabMandateList.AddtabMandateListRow(Row)
+      Dim LockFile = Path.Combine(Program.DataPath, "IsZaltevexLock.xml")
+      Dim Locks = XDocument.Load(LockFile)
+      Locks.Root.Add(<Lock File="26.XML" User="Kollege" Machine="Anderer" ProcessID="1" Time="01.02.2023 08:00:00"/>)
+      Locks.Save(LockFile)
+      Messenger.Answers.Enqueue(MsgBoxResult.Ok)
+      Program.MainWindow.OpenMandate(26)
+      Assert.Equal(25, Program.Base.Session.MandateID)
+
+      Dim Page = ShowPage(Of frmDatevSettings)(Program, "Datev")
+      Enter(Page.txtBoxMandateName, "Neuer Name", Page.txtBoxDatevDataFolder)
+      Assert.Equal("Neuer Name (0)", Program.MainWindow.ToolStripComboBoxMandates.Text)
+    End Using
+  End Sub
+
+  <Fact>
   Public Sub AccountPage_RefusesACreditorRangeEndBelowItsStart_AndKeepsTheAccounts()
     Using Program = StartWithMandate()
       Dim Page = ShowPage(Of frmAccountSettings)(Program, "Kontierung")
