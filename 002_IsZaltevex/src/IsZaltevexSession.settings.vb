@@ -226,13 +226,13 @@ Friend Class PriretroSettings
                 End If
                 If resultID = -1 Then
                     'Der ArchivPath darf keinem bereits verwendeten Ordner entsprechen
-                    value = value.Trim.ToLower.Replace("\", "")
+                    value = value.Trim.ToLower.TrimEnd("\"c)
 
                     Dim List As List(Of String) = _Session.DatevSettings.UsedFolders.Where(
                         Function(e)
                             ' Blank entries in UsedFolders are skipped, so an unset accounting
                             ' export folder never blocks the archive path.
-                            Return e.Trim.Length > 0 AndAlso e.Trim.ToLower.Replace("\", "") = value
+                            Return e.Trim.Length > 0 AndAlso e.Trim.ToLower.TrimEnd("\"c) = value
                         End Function).ToList
                     If List IsNot Nothing AndAlso List.Count > 0 Then
                         resultID = 865
