@@ -44,14 +44,14 @@ Friend Class IsZaltevexUpdater
     End Function
     ''' <summary>
     ''' This runs before the backup so the per-mandate _SIC copies are not copied into it. The match
-    ''' is case-insensitive and is made on the full path that GetFiles returns.
+    ''' is case-insensitive and is made on the file name only, not on the folder part of the path.
     ''' </summary>
     Private Sub CleanDataPath(DataPath As String)
         Dim astrFiles() As String = System.IO.Directory.GetFiles(DataPath)
         If Not IsNothing(astrFiles) Then
             If astrFiles.Length > 0 Then
                 For Each strFileName As String In astrFiles
-                    If strFileName.ToUpper.Contains("_SIC") Then
+                    If System.IO.Path.GetFileName(strFileName).ToUpper.Contains("_SIC") Then
                         System.IO.File.Delete(strFileName)
                     End If
                 Next
@@ -101,6 +101,7 @@ Friend Class IsZaltevexUpdater
 
         'Updates durchführen
         If bDoUpdate Then
+            Try
 
             ' These blocks must stay in ascending order and must not become ElseIf. Each one
             ' advances CurrentDataBaseVersion so the next block picks up, and a start at 19.2.1
@@ -178,11 +179,15 @@ Friend Class IsZaltevexUpdater
                 TempDataSet.WriteXml(DataSetFileName)
                 TempDataSet.Dispose()
             End If
+            Catch
+                RestoreBackupData(strBackUpDirectory)
+                Throw
+            End Try
         End If
 
 
-        ' The backup is removed only after the main store was written. An exception anywhere above
-        ' leaves the backup folder in DataPath.
+        ' The backup is removed only after the main store was written. An exception in BackupData
+        ' leaves the backup folder in DataPath; one during the steps restores the files from it.
         If bDoUpdate Then
             'Backup löschen
             ClearBackupData(strBackUpDirectory)
@@ -276,8 +281,12 @@ Friend Class IsZaltevexUpdater
                 End Using
             End If
         Next
-        ' This is outside the Try, so a clipboard failure here aborts the update.
-        My.Computer.Clipboard.Clear()
+        ' Clipboard errors are swallowed here too, so they do not abort the update.
+        Try
+            My.Computer.Clipboard.Clear()
+        Catch ex As Exception
+            'Laut Redmine 1032 darf es keine Meldungen geben
+        End Try
 
         Dim DatabaseVersionTable As DataTable = DataSetToFill.Tables("tabDataBaseVersion")
         ' Assumes tabDataBaseVersion has at least one row; Rows(0) throws otherwise.
@@ -328,7 +337,11 @@ Friend Class IsZaltevexUpdater
                 End Using
             End If
         Next
-        My.Computer.Clipboard.Clear()
+        Try
+            My.Computer.Clipboard.Clear()
+        Catch ex As Exception
+            'Laut Redmine 1032 darf es keine Meldungen geben
+        End Try
 
         Dim DatabaseVersionTable As DataTable = DataSetToFill.Tables("tabDataBaseVersion")
         DatabaseVersionTable.Rows(0).Item("Version") = "17.12.1"
@@ -388,7 +401,11 @@ Friend Class IsZaltevexUpdater
                 End Using
             End If
         Next
-        My.Computer.Clipboard.Clear()
+        Try
+            My.Computer.Clipboard.Clear()
+        Catch ex As Exception
+            'Laut Redmine 1032 darf es keine Meldungen geben
+        End Try
 
         Dim DatabaseVersionTable As DataTable = DataSetToFill.Tables("tabDataBaseVersion")
         DatabaseVersionTable.Rows(0).Item("Version") = "19.2.1"
@@ -436,7 +453,11 @@ Friend Class IsZaltevexUpdater
                 End Using
             End If
         Next
-        My.Computer.Clipboard.Clear()
+        Try
+            My.Computer.Clipboard.Clear()
+        Catch ex As Exception
+            'Laut Redmine 1032 darf es keine Meldungen geben
+        End Try
 
         Dim DatabaseVersionTable As DataTable = DataSetToFill.Tables("tabDataBaseVersion")
         DatabaseVersionTable.Rows(0).Item("Version") = "20.3.1"
@@ -476,7 +497,11 @@ Friend Class IsZaltevexUpdater
                 End Using
             End If
         Next
-        My.Computer.Clipboard.Clear()
+        Try
+            My.Computer.Clipboard.Clear()
+        Catch ex As Exception
+            'Laut Redmine 1032 darf es keine Meldungen geben
+        End Try
 
         Dim DatabaseVersionTable As DataTable = DataSetToFill.Tables("tabDataBaseVersion")
         DatabaseVersionTable.Rows(0).Item("Version") = "20.6.1"
@@ -611,7 +636,7 @@ Friend Class IsZaltevexUpdater
                 SettlementReportHeaderScontoInfosTable.Columns("ScontoAmountFullVAT").ColumnName = "ScontoAmountFullVAT19"
             End If
             If ColumnExists(SettlementReportHeaderScontoInfosTable, "ScontoAmountRedVAT") = False Then
-                SettlementReportHeaderScontoInfosTable.Columns.Add(New DataColumn("ScontoAmountRedVAT7"))
+                SettlementReportHeaderScontoInfosTable.Columns.Add(New DataColumn("ScontoAmountRedVAT7", GetType(Decimal)))
             Else
                 SettlementReportHeaderScontoInfosTable.Columns("ScontoAmountRedVAT").ColumnName = "ScontoAmountRedVAT7"
             End If
@@ -687,7 +712,11 @@ Friend Class IsZaltevexUpdater
                 End Using
             End If
         Next
-        My.Computer.Clipboard.Clear()
+        Try
+            My.Computer.Clipboard.Clear()
+        Catch ex As Exception
+            'Laut Redmine 1032 darf es keine Meldungen geben
+        End Try
 
         Dim DatabaseVersionTable As DataTable = DataSetToFill.Tables("tabDataBaseVersion")
         DatabaseVersionTable.Rows(0).Item("Version") = "22.5.1"
@@ -727,7 +756,11 @@ Friend Class IsZaltevexUpdater
                 End Using
             End If
         Next
-        My.Computer.Clipboard.Clear()
+        Try
+            My.Computer.Clipboard.Clear()
+        Catch ex As Exception
+            'Laut Redmine 1032 darf es keine Meldungen geben
+        End Try
 
         Dim DatabaseVersionTable As DataTable = DataSetToFill.Tables("tabDataBaseVersion")
         DatabaseVersionTable.Rows(0).Item("Version") = "22.10.1"
