@@ -27,14 +27,12 @@ Friend Class MainTreeview
         End If
         If Go Then
             _TreeIsBuilding = True
-            _Session = Session
-
-            RemoveForms()
-
             RemoveSessionHandlers()
+            _Session = Session
             ' Without a session the tree stays empty: the forms are disposed, the nodes cleared
             ' and nothing is rebuilt.
             If _Session Is Nothing Then
+                RemoveForms()
                 Go = False
                 _TreeIsBuilding = False
             End If
@@ -53,6 +51,7 @@ Friend Class MainTreeview
                     End If
                 End If
             End If
+            RemoveForms()
             _RootInfoNode = New TreeNode(_Session.DatevSettings.DatevSettingsRow.MandateName & " (" & _Session.DatevSettings.DatevSettingsRow.MandateNo.ToString & ")")
             _RootInfoNode.Tag = New NodeTagInfo("Info", NodeTagInfo.NodeTypes.Header, Nothing, Nothing)
             Me.Nodes.Add(_RootInfoNode)
@@ -97,10 +96,12 @@ Friend Class MainTreeview
                     Me.SelectedNode = NodeToSelect
                     Dim tempNodeTagInfo As NodeTagInfo = Me.SelectedNode.Tag
                     If SelectedNodeActiveControlName <> "" Then
-                        ' The Controls indexer searches only the form's direct children by name.
-                        Dim tempNodeControl = tempNodeTagInfo.Form.Controls(SelectedNodeActiveControlName)
-                        tempNodeControl.Focus()
-                        tempNodeControl.Select()
+                        ' Find searches the form's children and nested containers by name.
+                        Dim tempNodeControls = tempNodeTagInfo.Form.Controls.Find(SelectedNodeActiveControlName, True)
+                        If tempNodeControls.Length > 0 Then
+                            tempNodeControls(0).Focus()
+                            tempNodeControls(0).Select()
+                        End If
                     End If
                 End If
             End If
