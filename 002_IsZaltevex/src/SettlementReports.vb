@@ -136,11 +136,14 @@ Friend Class SettlementReports
         ' remove header
         Try
 
-            Call (From fileHeader In _IsZaltevexSession.DataSet.tabSettlementReportFileHeaders
-                  Where fileHeader.SettlementReportID = Settlement.ID).First.Delete()
-            ' AcceptChanges on the whole DataSet removes the deleted row for good and marks every
-            ' pending change in every table as unchanged.
-            _IsZaltevexSession.DataSet.AcceptChanges()
+            Dim fileHeaderRow = (From fileHeader In _IsZaltevexSession.DataSet.tabSettlementReportFileHeaders
+                  Where fileHeader.SettlementReportID = Settlement.ID).FirstOrDefault
+            If fileHeaderRow IsNot Nothing Then
+                fileHeaderRow.Delete()
+                ' AcceptChanges on the whole DataSet removes the deleted row for good and marks every
+                ' pending change in every table as unchanged.
+                _IsZaltevexSession.DataSet.AcceptChanges()
+            End If
         Catch ex As InvalidOperationException
             ' An empty sequence is ok for us: there was nothing to delete.
             If Not ex.Message.Contains("Sequenz enthält keine Elemente") Then
@@ -545,11 +548,12 @@ Friend Class SettlementReports
         ' case-insensitively. Once one does, every row is rewritten, including rows already under
         ' the root.
         If (From s In _IsZaltevexSession.DataSet.tabSettlementReports
-            Where Not s.ArchiveFolder.ToLower().StartsWith( _
+            Where s.RowState <> DataRowState.Deleted AndAlso Not s.ArchiveFolder.ToLower().StartsWith( _
                                            activeArchiveRootPath)).Any Then
             res = True
 
             For Each settlement In _IsZaltevexSession.DataSet.tabSettlementReports
+                If settlement.RowState = DataRowState.Deleted Then Continue For
                 ' Each ArchiveFolder must contain a year\month segment. Without one the root found
                 ' is empty, and String.Replace throws for an empty old value.
                 Dim currentArchivRootFolder = GetArchiveRootFolder(settlement.ArchiveFolder)
@@ -787,7 +791,7 @@ Friend Class SettlementReports
             ' new columns must be added here.
             Case "ID", "SortOrder", "TotalStatusImage", "TotalStatus", "TotalStatusInfo",
                     "KeepInView", "SettlementFileNo",
-                    "SettlemenDate",
+                    "SettlementDate",
                     "Decade", "DateFrom", "DateTo", "TotalPaymentAmount",
                     "ScontoAmountFullVAT", "ScontoAmountRedVAT", "ScontoAmountNoVAT", "ScontoTotalAmount",
                     "ArchiveFolder",

@@ -1465,7 +1465,7 @@ Friend Class frmSettlementReports
         Dim currentRow As DataGridViewRow = Nothing
         Dim Successful As Boolean = True
 
-        ' The query is deferred and only runs at Query.First, after the _DoFormEvents check.
+        ' The query is deferred and only runs at Query.FirstOrDefault, after the _DoFormEvents check.
         Dim Query = From r As DataGridViewRow In Me.DataGridviewSettlementReports.Rows
                     Where CInt(r.Cells("ID").Value) = SettlementID
 
@@ -1474,7 +1474,7 @@ Friend Class frmSettlementReports
         End If
         If Successful Then
             Try
-                currentRow = Query.First
+                currentRow = Query.FirstOrDefault
             Catch ex As System.InvalidOperationException
                 If Not ex.Message.Contains("Sequenz enthält keine Elemente") Then
                     Throw
