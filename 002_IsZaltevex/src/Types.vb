@@ -308,8 +308,9 @@ Friend Class DatevSettings
             ' appear in some Case, because an unlisted name reaches Case Else and throws
             ' ArgumentException.
             Case "ID", "AutoExportToDatev", "VoucherNoCompareDirectionID", "DatevMaxVoucherNo1Len", _
-                 "DatevKrExportTimeout", "DatevKrStapVTimeout", _
-                 "ImpersonalAccountsLength"                      'Bei diesen Eintragungen ist es egal, welchen Wert sie enthalten.
+                 "DatevKrExportTimeout", "DatevKrStapVTimeout"  'Bei diesen Eintragungen ist es egal, welchen Wert sie enthalten.
+            Case "ImpersonalAccountsLength"
+                If Not _DatevImpersonalAccountLengthValidator.Validate(Value.Trim) Then msg = _DatevImpersonalAccountLengthValidator.InValidateMessage
             Case "DatevBeraterNo"
                 If _DatevBeraterNoValidator.Validate(Value) = False Then msg = _DatevBeraterNoValidator.InValidateMessage
             Case "MandateName"
@@ -469,11 +470,10 @@ Friend Class DatevSettings
         For i As Integer = 0 To columnNames.Count - 1
             For j As Integer = 0 To columnNames.Count - 1
                 If i <> j Then
-                    ' Backslashes are removed before comparing, so "C:\Datev\" and "C:\Datev"
-                    ' match. "C:\Da\tev" also matches "C:\Datev", because both become
-                    ' "c:datev".
-                    Dim folderI As String = DatevSettingsRow.Item(columnNames(i)).ToString.Trim.ToLower.Replace("\", "")
-                    Dim folderII As String = DatevSettingsRow.Item(columnNames(j)).ToString.ToLower.Replace("\", "")
+                    ' Trailing backslashes are removed before comparing, so "C:\Datev\" and
+                    ' "C:\Datev" match.
+                    Dim folderI As String = DatevSettingsRow.Item(columnNames(i)).ToString.Trim.ToLower.TrimEnd("\"c)
+                    Dim folderII As String = DatevSettingsRow.Item(columnNames(j)).ToString.Trim.ToLower.TrimEnd("\"c)
 
                     ' Empty folders never clash, so an unset DatevDataFolder may sit beside
                     ' the others.
