@@ -184,7 +184,9 @@ Friend Class frmAccountSettings
                                                                                 txtBoxScontoAccountFullVAT16.Validated,
                                                                                 txtBoxScontoAccountRedVAT5.Validated,
                                                                                 txtBoxScontoCostCenterFullVAT16.Validated,
-                                                                                txtBoxScontoCostCenterRedVAT5.Validated
+                                                                                txtBoxScontoCostCenterRedVAT5.Validated,
+                                                                                txtBoxUnmappablesAccount.Validated,
+                                                                                txtBoxClearanceAccount.Validated
         If _DoValidateEvents = True Then
             Call ValidateForm()
         End If
