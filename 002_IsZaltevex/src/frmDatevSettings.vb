@@ -165,7 +165,7 @@ Friend Class frmDatevSettings
         End If
     End Sub
 
-    Private Sub TextBox__Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtBoxFiscalYear.Validated, txtBoxFiscalYearBeginDayAndMonth.Validated, txtBoxDatevProgFolder.Validated, txtBoxDatevDataFolder.Validated, txtBoxDatevOPDataCategoryID.Validated, txtBoxDatevOPFormatVersion.Validated, txtBoxDatevBeraterNo.Validated, txtBoxMandateNo.Validated, txtBoxMandateName.Validated, txtBoxWorkFolder.Validating, txtBoxExportFolder.Validated, txtBoxImpersonalAccountsLength.Validated
+    Private Sub TextBox__Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtBoxFiscalYear.Validated, txtBoxFiscalYearBeginDayAndMonth.Validated, txtBoxDatevProgFolder.Validated, txtBoxDatevDataFolder.Validated, txtBoxDatevOPDataCategoryID.Validated, txtBoxDatevOPFormatVersion.Validated, txtBoxDatevBeraterNo.Validated, txtBoxMandateNo.Validated, txtBoxMandateName.Validated, txtBoxWorkFolder.Validated, txtBoxExportFolder.Validated, txtBoxImpersonalAccountsLength.Validated
         If _DoValidateEvents Then
             ValidateForm()
         End If
