@@ -76,6 +76,12 @@ Friend Class frmGeneralSettings
         DataBasePath.Text = _GeneralSettings.Parent.DataPath
     End Sub
 
+    Private Sub frmGeneralSettings_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        ' OK has accepted its edits before closing, so this undoes only the edits of a dialog closed
+        ' otherwise, also with the window's close box.
+        _GeneralSettings.GeneralSettingsRow.RejectChanges()
+    End Sub
+
 #End Region
 
 #Region "Properties"

@@ -24,6 +24,14 @@ Public Class ExtrasTests
 
       TestProgram.AnswerDialog(Of frmGeneralSettings)(
         Sub(d)
+          Enter(d.txtFTPTimeout, "31000", d.txtProxyIP)
+          d.Close()
+        End Sub)
+      Program.MainWindow.ToolStripMenuItemGeneralSettings.PerformClick()
+      Assert.NotEqual(31000, Program.Base.GeneralSettings.GeneralSettingsRow.FtpTimeout)
+
+      TestProgram.AnswerDialog(Of frmGeneralSettings)(
+        Sub(d)
           Enter(d.txtIxnoviaWebServicesTimeOut, "20000", d.txtFTPTimeout)
           Enter(d.txtFTPTimeout, "30000", d.txtProxyIP)
           Enter(d.txtProxyIP, "127.0.0.1", d.txtProxyPort)
