@@ -23,6 +23,9 @@ Public Class frmInternalTables
 
     Private Sub frmInternalTables_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         fShown = True
+        If Me.ToolStripComboBoxTables.ComboBox.SelectedItem IsNot Nothing Then
+            ToolStripComboBoxTables_SelectedIndexChanged(Me.ToolStripComboBoxTables, EventArgs.Empty)
+        End If
     End Sub
 
     Private Sub ToolStripComboBoxTables_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ToolStripComboBoxTables.SelectedIndexChanged

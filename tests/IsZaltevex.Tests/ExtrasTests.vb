@@ -91,6 +91,7 @@ Public Class ExtrasTests
 
       Dim DebugFolder = Path.Combine(Program.DataPath, "Debug")
       Dim Tables As New List(Of String)
+      Dim ShownAtOpen As New List(Of Boolean)
       Dim ActiveWhileOpen = False
       TestProgram.EnterText(Program.Base.ImperatorPassword)
       TestProgram.AnswerDialog(Of frmInternalFunctions)(
@@ -99,6 +100,7 @@ Public Class ExtrasTests
           For Each Button In {f.ButtonShowBaseDataSet, f.ButtonShowSessionDataset}
             TestProgram.AnswerDialog(Of frmInternalTables)(
               Sub(t)
+                ShownAtOpen.Add(t.ToolStripComboBoxTables.Text = If(TryCast(t.DataGridView1.DataSource, DataTable)?.TableName, ""))
                 t.ToolStripComboBoxTables.SelectedIndex = t.ToolStripComboBoxTables.Items.Count - 1
                 Tables.Add(CType(t.DataGridView1.DataSource, DataTable).DataSet.DataSetName)
                 t.Close()
@@ -115,6 +117,7 @@ Public Class ExtrasTests
       Item.PerformClick()
       Assert.True(ActiveWhileOpen)
       Assert.Equal({"dtsIsZaltevexBase", "dtsIsZaltevexSession"}, Tables.ToArray)
+      Assert.Equal({True, True}, ShownAtOpen.ToArray)
       Assert.True(Program.Base.ImperatorModusIsActive)
       Assert.EndsWith("[Imperator]", Program.MainWindow.Text)
       Assert.False(Program.Base.Licence.IsToIgnore)
