@@ -311,9 +311,9 @@ Friend Class DatevCommunicator
         Next
 
         'Set protoocol file-Names
-        Dim WorkFolder As String = DatevSettings.ExportFolder
-        DatevKrStapVProtFileName = WorkFolder & "\" & DATEVAUTOEXPORTPROTFILENAME
-        DatevImportProtFileName = WorkFolder & "\" & DATEVIMPORTPROTFILENAME
+        Dim ExportFolder As String = DatevSettings.ExportFolder
+        DatevKrStapVProtFileName = ExportFolder & "\" & DATEVAUTOEXPORTPROTFILENAME
+        DatevImportProtFileName = ExportFolder & "\" & DATEVIMPORTPROTFILENAME
 
         'Delete old Protocol file
         If File.Exists(DatevKrStapVProtFileName) = True Then
@@ -324,7 +324,7 @@ Friend Class DatevCommunicator
         End If
 
         Dim DatevKrStapVExecutable As String = DatevSettings.DatevProgFolder & "\" & DATEVKRSTAPVEXEFILENAME
-        Dim KrStapvCall As String = DatevKrStapVExecutable & " -p""" & WorkFolder & """ -l""" & WorkFolder & """ -d" & DatevExportFilesForCommandline
+        Dim KrStapvCall As String = DatevKrStapVExecutable & " -p""" & ExportFolder & """ -l""" & ExportFolder & """ -d" & DatevExportFilesForCommandline
         If _IsZaltevexSession.LogDatevCalls = True Then
             _IsZaltevexSession.Log.AddLogEntry(ErrorLogLevels.Information, "Debug-Information. Aufruf Datev KrStapV.exeerfolgt mit folgenden Parametern:" & vbNewLine & KrStapvCall)
         End If
@@ -363,7 +363,7 @@ Friend Class DatevCommunicator
         End If
         File.Move(DatevKrStapVProtFileName, NewKrStapVProtFilePath)
         Settlement.DatevKrStapVProtocol = NewKrStapvProtFileName
-        DatevImportProtFileName = WorkFolder & "\" & DATEVIMPORTPROTFILENAME
+        DatevImportProtFileName = ExportFolder & "\" & DATEVIMPORTPROTFILENAME
         ' The import protocol is optional and archived only if the tool produced it.
         If File.Exists(DatevImportProtFileName) Then
             Dim NewImportProtFileName As String = DatevSettings.DatevBeraterNo.ToString & "_" & DatevSettings.MandateNo.ToString & "_" & ZIPFileNameParts.FileNameBody & "_" & DATEVIMPORTPROTFILENAME
