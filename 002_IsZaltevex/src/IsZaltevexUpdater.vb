@@ -260,7 +260,7 @@ Friend Class IsZaltevexUpdater
                     My.Computer.Clipboard.Clear()
                     My.Computer.Clipboard.SetText(strClipBoardText)
                 Catch ex As Exception
-                    'Laut Redmine 1032 darf es keine Meldungen geben
+                    'Es darf keine Meldungen geben
                 End Try
                 Using TempDataSet As New DataSet
                     Dim strOriginalFileName As String = _IsZaltevexBase.DataPath & "\" & MandateID.ToString.Trim & ".XML"
@@ -285,7 +285,7 @@ Friend Class IsZaltevexUpdater
         Try
             My.Computer.Clipboard.Clear()
         Catch ex As Exception
-            'Laut Redmine 1032 darf es keine Meldungen geben
+            'Es darf keine Meldungen geben
         End Try
 
         Dim DatabaseVersionTable As DataTable = DataSetToFill.Tables("tabDataBaseVersion")
@@ -320,7 +320,7 @@ Friend Class IsZaltevexUpdater
                     My.Computer.Clipboard.Clear()
                     My.Computer.Clipboard.SetText(strClipBoardText)
                 Catch ex As Exception
-                    'Laut Redmine 1032 darf es keine Meldungen geben
+                    'Es darf keine Meldungen geben
                 End Try
                 Using TempDataSet As New DataSet
                     Dim strOriginalFileName As String = _IsZaltevexBase.DataPath & "\" & MandateID.ToString.Trim & ".XML"
@@ -340,7 +340,7 @@ Friend Class IsZaltevexUpdater
         Try
             My.Computer.Clipboard.Clear()
         Catch ex As Exception
-            'Laut Redmine 1032 darf es keine Meldungen geben
+            'Es darf keine Meldungen geben
         End Try
 
         Dim DatabaseVersionTable As DataTable = DataSetToFill.Tables("tabDataBaseVersion")
@@ -383,7 +383,7 @@ Friend Class IsZaltevexUpdater
                     My.Computer.Clipboard.Clear()
                     My.Computer.Clipboard.SetText(strClipBoardText)
                 Catch ex As Exception
-                    'Laut Redmine 1032 darf es keine Meldungen geben
+                    'Es darf keine Meldungen geben
                 End Try
                 Using TempDataSet As New DataSet
                     Dim strOriginalFileName As String = _IsZaltevexBase.DataPath & "\" & MandateID.ToString.Trim & ".XML"
@@ -404,7 +404,7 @@ Friend Class IsZaltevexUpdater
         Try
             My.Computer.Clipboard.Clear()
         Catch ex As Exception
-            'Laut Redmine 1032 darf es keine Meldungen geben
+            'Es darf keine Meldungen geben
         End Try
 
         Dim DatabaseVersionTable As DataTable = DataSetToFill.Tables("tabDataBaseVersion")
@@ -435,7 +435,7 @@ Friend Class IsZaltevexUpdater
                     My.Computer.Clipboard.Clear()
                     My.Computer.Clipboard.SetText(strClipBoardText)
                 Catch ex As Exception
-                    'Laut Redmine 1032 darf es keine Meldungen geben
+                    'Es darf keine Meldungen geben
                 End Try
                 Using TempDataSet As New DataSet
                     Dim strOriginalFileName As String = _IsZaltevexBase.DataPath & "\" & MandateID.ToString.Trim & ".XML"
@@ -456,7 +456,7 @@ Friend Class IsZaltevexUpdater
         Try
             My.Computer.Clipboard.Clear()
         Catch ex As Exception
-            'Laut Redmine 1032 darf es keine Meldungen geben
+            'Es darf keine Meldungen geben
         End Try
 
         Dim DatabaseVersionTable As DataTable = DataSetToFill.Tables("tabDataBaseVersion")
@@ -480,7 +480,7 @@ Friend Class IsZaltevexUpdater
                     My.Computer.Clipboard.Clear()
                     My.Computer.Clipboard.SetText(strClipBoardText)
                 Catch ex As Exception
-                    'Laut Redmine 1032 darf es keine Meldungen geben
+                    'Es darf keine Meldungen geben
                 End Try
                 Using TempDataSet As New DataSet
                     Dim strOriginalFileName As String = _IsZaltevexBase.DataPath & "\" & MandateID.ToString.Trim & ".XML"
@@ -500,7 +500,7 @@ Friend Class IsZaltevexUpdater
         Try
             My.Computer.Clipboard.Clear()
         Catch ex As Exception
-            'Laut Redmine 1032 darf es keine Meldungen geben
+            'Es darf keine Meldungen geben
         End Try
 
         Dim DatabaseVersionTable As DataTable = DataSetToFill.Tables("tabDataBaseVersion")
@@ -695,7 +695,7 @@ Friend Class IsZaltevexUpdater
                     My.Computer.Clipboard.Clear()
                     My.Computer.Clipboard.SetText(strClipBoardText)
                 Catch ex As Exception
-                    'Laut Redmine 1032 darf es keine Meldungen geben
+                    'Es darf keine Meldungen geben
                 End Try
                 Using TempDataSet As New DataSet
                     Dim strOriginalFileName As String = _IsZaltevexBase.DataPath & "\" & MandateID.ToString.Trim & ".XML"
@@ -715,7 +715,7 @@ Friend Class IsZaltevexUpdater
         Try
             My.Computer.Clipboard.Clear()
         Catch ex As Exception
-            'Laut Redmine 1032 darf es keine Meldungen geben
+            'Es darf keine Meldungen geben
         End Try
 
         Dim DatabaseVersionTable As DataTable = DataSetToFill.Tables("tabDataBaseVersion")
@@ -739,7 +739,7 @@ Friend Class IsZaltevexUpdater
                     My.Computer.Clipboard.Clear()
                     My.Computer.Clipboard.SetText(strClipBoardText)
                 Catch ex As Exception
-                    'Laut Redmine 1032 darf es keine Meldungen geben
+                    'Es darf keine Meldungen geben
                 End Try
                 Using TempDataSet As New DataSet
                     Dim strOriginalFileName As String = _IsZaltevexBase.DataPath & "\" & MandateID.ToString.Trim & ".XML"
@@ -759,7 +759,7 @@ Friend Class IsZaltevexUpdater
         Try
             My.Computer.Clipboard.Clear()
         Catch ex As Exception
-            'Laut Redmine 1032 darf es keine Meldungen geben
+            'Es darf keine Meldungen geben
         End Try
 
         Dim DatabaseVersionTable As DataTable = DataSetToFill.Tables("tabDataBaseVersion")
