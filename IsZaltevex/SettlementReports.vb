@@ -108,16 +108,16 @@ Friend Class SettlementReports
     Friend Function GetReportHeaders(SettlementID As Integer) As List(Of dtsIsZaltevexSession.tabSettlementReportHeadersRow)
         ' Stays Nothing when the settlement has no file header, so callers must check for Nothing
         ' as well as for an empty list.
-        Dim eatRows As List(Of dtsIsZaltevexSession.tabSettlementReportHeadersRow) = Nothing
+        Dim headerRows As List(Of dtsIsZaltevexSession.tabSettlementReportHeadersRow) = Nothing
         Dim loadRows As Boolean = True
         Dim SettlementReportFileHeader As dtsIsZaltevexSession.tabSettlementReportFileHeadersRow = Nothing
 
         Try
             ' First throws on an empty sequence, and that is caught. Only the first matching file
             ' header is used.
-            SettlementReportFileHeader = (From fileatHeader In _IsZaltevexSession.DataSet.tabSettlementReportFileHeaders
-                                       Where fileatHeader.RowState <> DataRowState.Deleted AndAlso
-                                          fileatHeader.SettlementReportID = SettlementID).First
+            SettlementReportFileHeader = (From fileHeader In _IsZaltevexSession.DataSet.tabSettlementReportFileHeaders
+                                       Where fileHeader.RowState <> DataRowState.Deleted AndAlso
+                                          fileHeader.SettlementReportID = SettlementID).First
         Catch ex As Exception
             ' nothing 2 do
         End Try
@@ -125,12 +125,12 @@ Friend Class SettlementReports
 
 
         If loadRows = True Then
-            eatRows = (From eatHeader In _IsZaltevexSession.DataSet.tabSettlementReportHeaders
-                       Where eatHeader.RowState <> DataRowState.Deleted AndAlso
-                             eatHeader.SettlementReportFileHeaderID = SettlementReportFileHeader.ID).ToList()
+            headerRows = (From header In _IsZaltevexSession.DataSet.tabSettlementReportHeaders
+                       Where header.RowState <> DataRowState.Deleted AndAlso
+                             header.SettlementReportFileHeaderID = SettlementReportFileHeader.ID).ToList()
         End If
 
-        Return eatRows
+        Return headerRows
     End Function
     Friend Sub DeleteSettlementDetailInformations(Settlement As dtsIsZaltevexSession.tabSettlementReportsRow)
         ' remove header
