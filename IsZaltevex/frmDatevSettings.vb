@@ -176,17 +176,17 @@ Friend Class frmDatevSettings
     ''' field checks off so leaving the page raises no validation.
     ''' </summary>
     Private Sub frmDatevSettings_Shown_Visible_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged, Me.Shown
-        Dim BeJustified As Boolean = True
+        Dim DoValidate As Boolean = True
 
         If Not _HasShown Then
             _HasShown = True
         Else
             If Me.Visible = False Then
-                BeJustified = False
+                DoValidate = False
             End If
         End If
 
-        If BeJustified Then
+        If DoValidate Then
             ValidateForm()
             _DoValidateEvents = True
         Else
