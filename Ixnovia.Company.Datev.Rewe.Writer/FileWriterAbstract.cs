@@ -476,7 +476,7 @@ namespace Ixnovia.Company.Datev.Rewe.Writer
 
             if (datevCSVFieldType == DatevCSVFieldType.Text)
             {
-                valueString = "\"" + valueString + "\"";
+                valueString = "\"" + valueString.Replace("\"", "\"\"") + "\"";
             }
 
             return valueString;

@@ -55,7 +55,7 @@ namespace Writer.Tests
             AccountingRecord credit = new AccountingRecord
             {
                 Amount = 50m, DebitCreditIdentifier = "H", AccountNo = 70002, ContraAccountNo = 1200,
-                DocumentField1 = "GS0815", Date = new DateTime(2024, 3, 5), Text = "Gutschrift 0815",
+                DocumentField1 = "GS0815", Date = new DateTime(2024, 3, 5), Text = "Gutschrift \"Muster\" 0815",
             };
             return new List<AccountingRecord> { debit, credit };
         }
@@ -92,6 +92,7 @@ namespace Writer.Tests
             Assert.Equal(new[] { "\"Herkunft\"", "\"Avis 4711\"" }, new[] { debit[art1], debit[inhalt1] });
             Assert.Equal(new[] { "50,00", "\"H\"" }, credit.Take(2));
             Assert.Equal("\"\"", credit[8]);
+            Assert.Equal("\"Gutschrift \"\"Muster\"\" 0815\"", credit[13]);
             Assert.Equal(new[] { "\"\"", "\"\"" }, new[] { credit[art1], credit[inhalt1] });
         }
 
