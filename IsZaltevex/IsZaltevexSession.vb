@@ -108,6 +108,7 @@ Friend Class IsZaltevexSession
             Me.SyncShadowsWithIsZaltevexBase()
             RaiseEvent InitializingComplete()
         Catch e As Exception
+            If _XMLDBManager IsNot Nothing Then _XMLDBManager.Dispose()
             RaiseEvent InitializingFailed()
             If TypeOf e Is xmlDBManager.DataBaseIsLockedException Then
                 Throw New MandateLockedException

@@ -78,6 +78,31 @@ Public Class StartUpdateTests
     End Using
   End Sub
 
+  ''' <summary>
+  ''' A mandate file of a version that this program does not update is not opened (829), and its lock
+  ''' is released, so that the lock file no longer names it after the program ends.
+  ''' </summary>
+  <Fact>
+  Public Sub MandateFileOfAnotherVersion_IsNotOpened_AndNotLeftLocked()
+    Using Program = StartWithMandate()
+      Program.Close()
+      Dim MandateFile = Path.Combine(Program.DataPath, "25.XML")
+      Dim Mandate = XDocument.Load(MandateFile)
+      Mandate.Root.Element(Mandate.Root.Name.Namespace + "tabDataBaseVersion").Element(Mandate.Root.Name.Namespace + "Version").Value = "99.1.1"
+      Mandate.Save(MandateFile)
+
+      Program.Start()
+      Dim Shown = ""
+      HostDialogs.AnswerMsgBox("OK", Sub(t) Shown = t)
+      Program.MainWindow.OpenMandate(25)
+      Assert.Null(Program.Base.Session)
+      Assert.StartsWith(Program.Base.Messenger.Message(829).Text("Datenbankversion der Session 99.1.1"), Shown)
+      Dim LockFile = Path.Combine(Program.DataPath, Program.Base.LockFileName)
+      Program.Close()
+      Assert.False(File.Exists(LockFile) AndAlso File.ReadAllText(LockFile).Contains("25.XML"))
+    End Using
+  End Sub
+
   <Fact>
   Public Sub DatabaseOfAVersionWithoutUpdate_EndsTheStartWithMessage2()
     Using Program As New TestProgram
