@@ -1314,7 +1314,7 @@ Friend Class PriretroReader : Implements IDisposable
                             If VatTypes.VATTypeFullVat = VATType.FullVAT16 Then Result.ScontoAmountFullVAT16 = reportHeader.SkontoBetrag
                             If VatTypes.VATTypeFullVat = VATType.FullVAT19 Then Result.ScontoAmountFullVAT19 = reportHeader.SkontoBetrag
                             ScontoArray.Add(New VATAmountItem With {.Amount = FatAmountFullVAT, .VATType = VatTypes.VATTypeFullVat})
-                            SkontoAmountAllocated = True
+                            SkontoAmountAllocated = VatTypes.VATTypeFullVat <> VATType.NoVAT
                         End If
 
                         If VatConstant = 1 AndAlso FatAmountRedVAT <> 0 Then
@@ -1323,7 +1323,7 @@ Friend Class PriretroReader : Implements IDisposable
                                 If VatTypes.VATTypeReducedVat = VATType.RedVAT7 Then Result.ScontoAmountRedVAT7 = reportHeader.SkontoBetrag
                                 SklLogEntryHeader = "Brechnungsgrundlage für den Skonto.betrag ist der Umsatz mit ermäßigter Umsatzsteuer. " & _
                                                     "Skontobetrag = " & Format(reportHeader.SkontoBetrag, "0.00")
-                                SkontoAmountAllocated = True
+                                SkontoAmountAllocated = VatTypes.VATTypeReducedVat <> VATType.NoVAT
                             End If
                             ' The reduced-rate net amount is listed even when the discount went to
                             ' the full rate.
@@ -1861,9 +1861,9 @@ Friend Class PriretroReader : Implements IDisposable
 
 
     ''' <summary>
-    ''' Finds which rate produced the VAT amount on the invoice. It tries each rate of VATType in
-    ''' declaration order and stops at the first match, so at most one of VATTypeFullVat and
-    ''' VATTypeReducedVat is set. A rate nobody matched stays NoVAT.
+    ''' Finds which rates produced the VAT amounts on the invoice. It tries each rate of VATType in
+    ''' declaration order and stops once VATTypeFullVat and VATTypeReducedVat are both set, so an
+    ''' invoice with full and reduced amounts gets both. A rate nobody matched stays NoVAT.
     ''' </summary>
     Private Function GetVatTypes(ByVal reportHeader As dtsIsZaltevexSession.tabSettlementReportHeadersRow) As InvoiceVATInfo
         'Berechnung, welchen VatType die Netto_MWST_halb oder Netto_MWST_voll zuzuordnen sind.
@@ -1915,7 +1915,7 @@ Friend Class PriretroReader : Implements IDisposable
                         Case VATType.RedVAT5 : Result.VATTypeReducedVat = CheckVatType
                         Case VATType.RedVAT7 : Result.VATTypeReducedVat = CheckVatType
                     End Select
-                    Exit For
+                    If Result.VATTypeFullVat <> VATType.NoVAT AndAlso Result.VATTypeReducedVat <> VATType.NoVAT Then Exit For
                 End If
             End If
         Next

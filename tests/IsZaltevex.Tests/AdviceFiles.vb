@@ -28,13 +28,16 @@ Friend Module AdviceFiles
   ''' Writes RA_&lt;decade 2 digits&gt;&lt;member number 9 digits&gt;.ZIP (e.g. RA_05000012345.ZIP, the member
   ''' number in characters 6-14) into Folder and returns its full name. Dekade, dates and Belegdatum
   ''' of the PDF: Decade, SettlementDate - 14 days to SettlementDate - 5 days, SettlementDate.
+  ''' SecondInvoiceVat: fields 9 to 12 of RE-2023-0816 (net and VAT at the reduced rate, net and VAT at
+  ''' the full rate).
   ''' </summary>
   Friend Function MakeAdviceZip(Folder As String,
                                 Optional MemberNo As Integer = MEMBERNO,
                                 Optional Decade As Integer = 5,
                                 Optional [Variant] As AdviceVariant = AdviceVariant.Valid,
                                 Optional SettlementDate As Date = #2/15/2023#,
-                                Optional Version As String = "1.3") As String
+                                Optional Version As String = "1.3",
+                                Optional SecondInvoiceVat As String = "+000000000;+000000000;+000005000;+000000950") As String
     Directory.CreateDirectory(Folder)
     Dim Body = "RA_" & Decade.ToString("00") & MemberNo.ToString("000000000")
     Dim ZipName = Path.Combine(Folder, Body & ".ZIP")
@@ -43,7 +46,7 @@ Friend Module AdviceFiles
     If File.Exists(ZipName) Then File.Delete(ZipName)
     Using Zip = ZipFile.Open(ZipName, ZipArchiveMode.Create)
       Using Writer As New StreamWriter(Zip.CreateEntry(Body & ".ASC").Open(), Encoding.GetEncoding(1252))
-        Writer.Write(AscText(MemberNo, DateFrom, DateTo, SettlementDate, Version))
+        Writer.Write(AscText(MemberNo, DateFrom, DateTo, SettlementDate, Version, SecondInvoiceVat))
       End Using
       Dim Pdf = AdvicePdf(MemberNo, Decade, DateFrom, DateTo, SettlementDate, [Variant])
       Using Stream = Zip.CreateEntry("ABR_" & MemberNo.ToString("000000000") & "_" & SettlementDate.Year & "_" & Decade.ToString("00") & ".pdf").Open()
@@ -53,14 +56,14 @@ Friend Module AdviceFiles
     Return ZipName
   End Function
 
-  Private Function AscText(MemberNo As Integer, DateFrom As Date, DateTo As Date, SettlementDate As Date, Version As String) As String
+  Private Function AscText(MemberNo As Integer, DateFrom As Date, DateTo As Date, SettlementDate As Date, Version As String, SecondInvoiceVat As String) As String
     Dim Booked = DateTo.ToString("yyyyMMdd")
     Return String.Join(vbCrLf,
       "D;" & SettlementDate.ToString("yyyyMMdd") & ";RA;" & MemberNo & ";17;" & Version,
       "K;+4012345000009;+0000004711;Muster Lieferant GmbH;RE-2023-0815;+000000001;" & DateFrom.ToString("yyyyMMdd") &
         ";EUR;+000000000;+000000000;+000000000;+000010000;+000001900;+000000000;+000000000;+000011900;+000011900;+000000238;" & Booked,
       "K;+4012345000009;+0000004711;Muster Lieferant GmbH;RE-2023-0816;+000000002;" & DateFrom.AddDays(2).ToString("yyyyMMdd") &
-        ";EUR;+000000000;+000000000;+000000000;+000005000;+000000950;+000000000;+000000000;+000005950;+000005950;+000000119;" & Booked) & vbCrLf
+        ";EUR;+000000000;" & SecondInvoiceVat & ";+000000000;+000000000;+000005950;+000005950;+000000119;" & Booked) & vbCrLf
   End Function
 
   ''' <summary>One A4 page, Helvetica 10 pt; each text at (x, baseline from the top) as in the format description.</summary>

@@ -72,6 +72,29 @@ Public Class AdviceImportTests
   End Sub
 
   ''' <summary>
+  ''' The discount of an invoice goes to the rate that its VAT amount fits. RE-2023-0816 with 20,00 at 7 %
+  ''' beside 50,00 at 19 %: its 1,19 stays at 19 %, the advice is read, and the log lists both rates. With
+  ''' 50,00 and a VAT amount that fits no rate (5,00), the log says that the discount could not be
+  ''' assigned, and the file's sums then differ from the PDF's.
+  ''' </summary>
+  <Theory>
+  <InlineData("+000002000;+000000140;+000005000;+000000950", 1, "Netto-Betrag Regel-Umsatzsteuer (19%):    50,00")>
+  <InlineData("+000000000;+000000000;+000005000;+000000500", 0, "Der Skontobetrag konnte nicht zugeordnet werden. Rechnung-Nr:2")>
+  Public Sub ManualImport_AssignsTheDiscountToTheRateItsVATAmountFits(SecondInvoiceVat As String, Advices As Integer, LogText As String)
+    Using Program = StartWithAdviceMandate()
+      Dim Zip = MakeAdviceZip(Path.Combine(Program.DataPath, "Eingang"), SecondInvoiceVat:=SecondInvoiceVat)
+
+      ixnoviaUniversal.Messenger.Answers.Enqueue(MsgBoxResult.Ok)
+      ixnoviaUniversal.Messenger.Answers.Enqueue(MsgBoxResult.Ok)
+      ImportManually(Program, Zip)
+
+      Assert.Equal(Advices, Program.Base.Session.DataSet.tabSettlementReports.Count)
+      Dim Log = File.ReadAllText(WorkFile(Program, "LOG_1001_56.txt"), Text.Encoding.GetEncoding(1252))
+      Assert.Contains(LogText, Log)
+    End Using
+  End Sub
+
+  ''' <summary>
   ''' Functions ▸ "Zaltevex anzeigen (PDF)" unpacks the archived ZIP into the work folder, keeps the
   ''' PDF and hands it to Process.Start. Mono 6.8 starts no document opener (its ShellExecute
   ''' emulation only runs the file itself and refuses a file without execute permission with
